@@ -77,6 +77,9 @@ Partial Public Class UserNeu
                 ' again and no earlier picture choice is kept.
                 My.Forms.UserNeuBild = Nothing
                 UserNeuBild.ShowDialog()
+                ' UserNeuBild closes this hidden dialog; where that close reached it while it was
+                ' disabled behind UserNeuBild (Mono), it is closed here.
+                If Not Me.Visible Then Me.Close()
             End If
         End If
     End Sub

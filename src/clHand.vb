@@ -144,6 +144,29 @@ Public Partial Class clHand
 
     End Sub
 
+    ''' <summary>
+    ''' Places the ten finger targets over the hand picture, 1 = left little finger to 10 = right
+    ''' little finger, in the colours of their keys; a click goes to KeyBoard.PicFinger_click.
+    ''' </summary>
+    Private Sub clHand_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim intLinks() As Integer = {0, 30, 95, 160, 225, 285}
+        Dim intOben() As Integer = {0, 120, 55, 30, 60, 190}
+        Dim strFarbe() As String = {"", "Blue", "Gray", "Green", "Yellow", "Pink"}
+        For intI As Integer = 1 To 10
+            Dim intF As Integer = IIf(intI <= 5, intI, 11 - intI)
+            objPicFinger(intI) = New clPictureBox
+            objPicFinger(intI).BackColor = FingerColor(strFarbe(intF))
+            ' Designer coordinates, corrected for DPI like the other children.
+            objPicFinger(intI).SetBounds(IIf(intI <= 5, intLinks(intF), 697 - intLinks(intF) - 50) * gblDpiCorX, intOben(intF) * gblDpiCorY, 50 * gblDpiCorX, 90 * gblDpiCorY)
+            objPicFinger(intI).Cursor = Cursors.Hand
+            AddHandler objPicFinger(intI).Click, AddressOf KeyBoard.PicFinger_click
+            Me.Controls.Add(objPicFinger(intI))
+            objPicFinger(intI).BringToFront()
+        Next
+        bolStart = False
+        resizeForm()
+    End Sub
+
     Private Sub clHand_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         resizeForm()
     End Sub

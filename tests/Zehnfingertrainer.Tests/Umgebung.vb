@@ -1,0 +1,72 @@
+' Test helpers: a fresh data folder with the settings loaded as StartLogo loads them, and answers
+' to the modal dialogs a job opens.
+Friend Module Umgebung
+    Public ReadOnly Daten As String = Path.Combine(Path.GetTempPath(), "zft-tests")
+
+    ''' <summary>
+    ''' The program's default form instances, as its own code reaches them.
+    ''' </summary>
+    Public ReadOnly Property Forms As My.MyProject.MyForms
+        Get
+            Return My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' A trainer.ini beside the program points every data file into Daten; StartLogo then loads
+    ''' the settings, its licence check stays unstarted.
+    ''' </summary>
+    Public Sub Starte()
+        If Directory.Exists(Daten) Then Directory.Delete(Daten, True)
+        Directory.CreateDirectory(Daten)
+        File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "trainer.ini"), "[Config]" & vbCrLf & "TrainerIniPfad=" & Daten & "/trainer.ini" & vbCrLf)
+        File.WriteAllText(Daten & "/trainer.ini", "[Config]" & vbCrLf & "TextePfad=" & Daten & "/Texte/" & vbCrLf)
+        Forms.StartLogo = Nothing
+        Forms.StartLogo.Show()
+        Forms.StartLogo.Timer.Enabled = False
+        Forms.StartLogo.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Runs aktion once on the first open form whose name or type name is strForm, as soon as the
+    ''' message loop (a modal dialog's too) shows it.
+    ''' </summary>
+    Public Sub Antworte(ByVal strForm As String, ByVal aktion As Action(Of Form))
+        Dim tim As New Timer With {.Interval = 50}
+        AddHandler tim.Tick, Sub()
+                                 For Each frm As Form In Application.OpenForms
+                                     If (frm.Name = strForm Or frm.GetType.Name = strForm) And frm.Visible Then
+                                         tim.Stop()
+                                         aktion(frm)
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tim.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next message box (Mono's MessageBoxForm) with the button whose caption holds
+    ''' strKnopf, and hands its title and text to merke.
+    ''' </summary>
+    Public Sub AntworteMeldung(ByVal strKnopf As String, Optional ByVal merke As Action(Of String) = Nothing)
+        Antworte("MessageBoxForm", Sub(frm)
+                                       If merke IsNot Nothing Then merke(frm.Text & ": " & frm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm))
+                                       For Each btn As Button In Knöpfe(frm)
+                                           If btn.Text.Contains(strKnopf) Then btn.PerformClick() : Exit Sub
+                                       Next
+                                       frm.Close()
+                                   End Sub)
+    End Sub
+
+    Private Function Knöpfe(ByVal ctl As Control) As IEnumerable(Of Button)
+        Return ctl.Controls.OfType(Of Button).Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Knöpfe(c)))
+    End Function
+
+    ''' <summary>
+    ''' Calls a form's private event handler, as its control would.
+    ''' </summary>
+    Public Sub Rufe(ByVal obj As Object, ByVal strHandler As String, Optional ByVal e As EventArgs = Nothing)
+        obj.GetType().GetMethod(strHandler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(obj, {obj, If(e, EventArgs.Empty)})
+    End Sub
+End Module
