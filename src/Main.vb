@@ -267,6 +267,9 @@ Public Class Main
         LadeÜbungstexte()
 
         LadeText(gblLstÜbungstext, cmbÜbungstextgruppe.Text)
+        ' Restacks the child windows; under Mono the top controls (text, name, picture) stay
+        ' unpainted until their order is set once more.
+        txtÜbungstext.BringToFront()
         ' Cleared before maximizing so that Main_Resize handles the maximize.
         bolstart = False
         Me.WindowState = FormWindowState.Maximized
