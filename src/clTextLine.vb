@@ -13,12 +13,7 @@ Public Class clTextLine
         txtLeft.Text = ""
         txtMid.Text = tLeft(strText, 1)
         txtRight.Text = Mid(strText, 2)
-        If gblColorTextline Then
-            For i As Integer = 0 To txtRight.TextLength - 1
-                txtRight.Select(i, 1)
-                txtRight.SelectionColor = FingerColor(GetColor(txtRight.Text.Chars(i)))
-            Next
-        End If
+        Färbe(txtRight)
         MarkiereTaste()
     End Sub
 
@@ -29,9 +24,9 @@ Public Class clTextLine
     Public Function CheckText(ByVal strZeichen As String) As Boolean
         If txtMid.Text = "" Or strZeichen <> txtMid.Text Then Return False
 
+        txtLeft.Text &= txtMid.Text
+        Färbe(txtLeft)
         txtLeft.Select(txtLeft.TextLength, 0)
-        txtLeft.SelectionColor = txtMid.ForeColor
-        txtLeft.SelectedText = txtMid.Text
         txtLeft.ScrollToCaret()
 
         txtMid.Text = tLeft(txtRight.Text, 1)
@@ -41,6 +36,17 @@ Public Class clTextLine
         MarkiereTaste()
         Return True
     End Function
+
+    ''' <summary>
+    ''' With gblColorTextline each character takes its finger's colour.
+    ''' </summary>
+    Sub Färbe(ByVal txtBox As RichTextBox)
+        If Not gblColorTextline Then Exit Sub
+        For i As Integer = 0 To txtBox.TextLength - 1
+            txtBox.Select(i, 1)
+            txtBox.SelectionColor = FingerColor(GetColor(txtBox.Text.Chars(i)))
+        Next
+    End Sub
 
     ''' <summary>
     ''' gblCurKey becomes the key that types the character due. With gblShapeOn that key is marked,
@@ -95,5 +101,9 @@ Public Class clTextLine
         txtLeft.Font = fntZeile
         txtMid.Font = fntZeile
         txtRight.Font = fntZeile
+    End Sub
+
+    Private Sub clTextLine_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        resizeForm()
     End Sub
 End Class

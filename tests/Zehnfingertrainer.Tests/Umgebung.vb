@@ -64,6 +64,31 @@ Friend Module Umgebung
     End Function
 
     ''' <summary>
+    ''' Lets the message loop run until bedingung holds, at most intSekunden.
+    ''' </summary>
+    Public Sub Warte(ByVal bedingung As Func(Of Boolean), Optional ByVal intSekunden As Integer = 15)
+        Dim datEnde As Date = Now.AddSeconds(intSekunden)
+        While Not bedingung() And Now < datEnde
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.True(bedingung(), "Zeit abgelaufen")
+    End Sub
+
+    ''' <summary>
+    ''' Main opened for Anna with the default text, as the login opens it.
+    ''' </summary>
+    Public Sub StarteMain()
+        Umgebung.Starte()
+        gblÜbungstextgruppe = "01 Reihen (ab Mittellinie)"
+        gblLstÜbungstext = "01. Im Stall kl. (Grundstellung)"
+        gblLstÜbung = ""
+        Forms.Main = Nothing
+        Forms.Main.Show()
+        Forms.Main.lxtMeinName.Text = "Anna"
+    End Sub
+
+    ''' <summary>
     ''' Calls a form's private event handler, as its control would.
     ''' </summary>
     Public Sub Rufe(ByVal obj As Object, ByVal strHandler As String, Optional ByVal e As EventArgs = Nothing)
