@@ -50,7 +50,7 @@ Public Class DeklarationenTests
         AntworteMeldung("OK", Sub(s) strMeldung = s)
         Forms.register.cmdFreischlaten.PerformClick()
 
-        Assert.Contains("txtSchluesselFalsch", strMeldung)
+        Assert.Contains(GetWord("txtSchluesselFalsch", LoadLanguageFile("de", "register-Code")), strMeldung)
         Assert.Equal("", gblLizenzSchlüssel)
         Assert.Equal(strLizenz, If(File.Exists(gblLizenzdatPfad), File.ReadAllText(gblLizenzdatPfad), Nothing))
         Forms.register.Close()
