@@ -33,7 +33,21 @@ Public Class KeyBoardTests
         Dim strZeile() As String = File.ReadAllLines(gblHighscorePfad & "Anna.st")(0).Split(";"c)
         Assert.Equal({"01 Reihen (ab Mittellinie)", "01. Im Stall kl. (Grundstellung)", "TTRFI"}, strZeile.Skip(1).Take(3))
         Assert.Equal({CStr(intPunkte), "1"}, strZeile.Skip(5).Take(2))
+
+        ' Meine Ergebnisse and Datei > Ergebnisse aktueller Text list the round.
+        Assert.Contains(strZeile(0) & " | 01. Im Stall kl. (Grundstellung)", StatistikZeilen(Sub() Forms.Main.cmdMeineErgebnisse.PerformClick()))
+        Assert.Contains("[Anna]", StatistikZeilen(Sub() Forms.Main.ErgebnisseAktuellerTextToolStripMenuItem.PerformClick()))
     End Sub
+
+    Private Function StatistikZeilen(ByVal öffne As Action) As String
+        Dim strZeilen As String = ""
+        Antworte("Statistik", Sub(frm)
+                                  strZeilen = String.Join(vbLf, Forms.Statistik.lstStatistik.Items.Cast(Of Object))
+                                  frm.Close()
+                              End Sub)
+        öffne()
+        Return strZeilen
+    End Function
 
     <Fact>
     Public Sub MausrundeMitEinemFalschenFingerEndetImErgebnis()
