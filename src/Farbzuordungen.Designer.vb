@@ -48,17 +48,16 @@ Partial Class Farbzuordungen
         Me.txtBlue.BackColor = System.Drawing.Color.DimGray
         Me.txtBlue.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtBlue.Location = New System.Drawing.Point(88, 12)
-        Me.txtBlue.Multiline = False
-        Me.txtBlue.Name = "txtBlue"
+                Me.txtBlue.Name = "txtBlue"
         Me.txtBlue.ReadOnly = True
         Me.txtBlue.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
-        Me.txtBlue.Size = New System.Drawing.Size(420, 30)
+        Me.txtBlue.Size = New System.Drawing.Size(420, 52)
         Me.txtBlue.TabIndex = 1
         Me.txtBlue.Text = ""
         '
         'lblGray
         '
-        Me.lblGray.Location = New System.Drawing.Point(12, 56)
+        Me.lblGray.Location = New System.Drawing.Point(12, 74)
         Me.lblGray.Name = "lblGray"
         Me.lblGray.Size = New System.Drawing.Size(70, 20)
         Me.lblGray.TabIndex = 2
@@ -68,18 +67,17 @@ Partial Class Farbzuordungen
         '
         Me.txtGray.BackColor = System.Drawing.Color.DimGray
         Me.txtGray.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtGray.Location = New System.Drawing.Point(88, 52)
-        Me.txtGray.Multiline = False
-        Me.txtGray.Name = "txtGray"
+        Me.txtGray.Location = New System.Drawing.Point(88, 70)
+                Me.txtGray.Name = "txtGray"
         Me.txtGray.ReadOnly = True
         Me.txtGray.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
-        Me.txtGray.Size = New System.Drawing.Size(420, 30)
+        Me.txtGray.Size = New System.Drawing.Size(420, 52)
         Me.txtGray.TabIndex = 3
         Me.txtGray.Text = ""
         '
         'lblGreen
         '
-        Me.lblGreen.Location = New System.Drawing.Point(12, 96)
+        Me.lblGreen.Location = New System.Drawing.Point(12, 132)
         Me.lblGreen.Name = "lblGreen"
         Me.lblGreen.Size = New System.Drawing.Size(70, 20)
         Me.lblGreen.TabIndex = 4
@@ -89,18 +87,17 @@ Partial Class Farbzuordungen
         '
         Me.txtGreen.BackColor = System.Drawing.Color.DimGray
         Me.txtGreen.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtGreen.Location = New System.Drawing.Point(88, 92)
-        Me.txtGreen.Multiline = False
-        Me.txtGreen.Name = "txtGreen"
+        Me.txtGreen.Location = New System.Drawing.Point(88, 128)
+                Me.txtGreen.Name = "txtGreen"
         Me.txtGreen.ReadOnly = True
         Me.txtGreen.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
-        Me.txtGreen.Size = New System.Drawing.Size(420, 30)
+        Me.txtGreen.Size = New System.Drawing.Size(420, 52)
         Me.txtGreen.TabIndex = 5
         Me.txtGreen.Text = ""
         '
         'lblYellow
         '
-        Me.lblYellow.Location = New System.Drawing.Point(12, 136)
+        Me.lblYellow.Location = New System.Drawing.Point(12, 190)
         Me.lblYellow.Name = "lblYellow"
         Me.lblYellow.Size = New System.Drawing.Size(70, 20)
         Me.lblYellow.TabIndex = 6
@@ -110,18 +107,17 @@ Partial Class Farbzuordungen
         '
         Me.txtYellow.BackColor = System.Drawing.Color.DimGray
         Me.txtYellow.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtYellow.Location = New System.Drawing.Point(88, 132)
-        Me.txtYellow.Multiline = False
-        Me.txtYellow.Name = "txtYellow"
+        Me.txtYellow.Location = New System.Drawing.Point(88, 186)
+                Me.txtYellow.Name = "txtYellow"
         Me.txtYellow.ReadOnly = True
         Me.txtYellow.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
-        Me.txtYellow.Size = New System.Drawing.Size(420, 30)
+        Me.txtYellow.Size = New System.Drawing.Size(420, 52)
         Me.txtYellow.TabIndex = 7
         Me.txtYellow.Text = ""
         '
         'lblPink
         '
-        Me.lblPink.Location = New System.Drawing.Point(12, 176)
+        Me.lblPink.Location = New System.Drawing.Point(12, 248)
         Me.lblPink.Name = "lblPink"
         Me.lblPink.Size = New System.Drawing.Size(70, 20)
         Me.lblPink.TabIndex = 8
@@ -131,18 +127,17 @@ Partial Class Farbzuordungen
         '
         Me.txtPink.BackColor = System.Drawing.Color.DimGray
         Me.txtPink.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtPink.Location = New System.Drawing.Point(88, 172)
-        Me.txtPink.Multiline = False
-        Me.txtPink.Name = "txtPink"
+        Me.txtPink.Location = New System.Drawing.Point(88, 244)
+                Me.txtPink.Name = "txtPink"
         Me.txtPink.ReadOnly = True
         Me.txtPink.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
-        Me.txtPink.Size = New System.Drawing.Size(420, 30)
+        Me.txtPink.Size = New System.Drawing.Size(420, 52)
         Me.txtPink.TabIndex = 9
         Me.txtPink.Text = ""
         '
         'cmdClose
         '
-        Me.cmdClose.Location = New System.Drawing.Point(408, 216)
+        Me.cmdClose.Location = New System.Drawing.Point(408, 304)
         Me.cmdClose.Name = "cmdClose"
         Me.cmdClose.Size = New System.Drawing.Size(100, 28)
         Me.cmdClose.TabIndex = 10
@@ -154,7 +149,7 @@ Partial Class Farbzuordungen
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.cmdClose
-        Me.ClientSize = New System.Drawing.Size(520, 256)
+        Me.ClientSize = New System.Drawing.Size(520, 344)
         Me.Controls.Add(Me.cmdClose)
         Me.Controls.Add(Me.txtBlue)
         Me.Controls.Add(Me.lblBlue)
