@@ -46,6 +46,7 @@ Partial Class Main
         Me.TexteBearbeitenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AdminToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OptionenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.KeymapEditorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UserverwaltungToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SchülerLehrerModusToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LizenzToolStripMenuItem = New System.Windows.Forms.ToolStripSeparator()
@@ -292,7 +293,7 @@ Partial Class Main
         '
         'AdminToolStripMenuItem
         '
-        Me.AdminToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionenToolStripMenuItem, Me.UserverwaltungToolStripMenuItem, Me.SchülerLehrerModusToolStripMenuItem, Me.LizenzToolStripMenuItem, Me.LizenzToolStripMenuItem1})
+        Me.AdminToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionenToolStripMenuItem, Me.UserverwaltungToolStripMenuItem, Me.SchülerLehrerModusToolStripMenuItem, Me.KeymapEditorToolStripMenuItem, Me.LizenzToolStripMenuItem, Me.LizenzToolStripMenuItem1})
         Me.AdminToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Bold)
         Me.AdminToolStripMenuItem.Name = "AdminToolStripMenuItem"
         Me.AdminToolStripMenuItem.Size = New System.Drawing.Size(113, 21)
@@ -315,6 +316,12 @@ Partial Class Main
         Me.SchülerLehrerModusToolStripMenuItem.Name = "SchülerLehrerModusToolStripMenuItem"
         Me.SchülerLehrerModusToolStripMenuItem.Size = New System.Drawing.Size(212, 22)
         Me.SchülerLehrerModusToolStripMenuItem.Text = "Schüler/Lehrer Modus"
+        '
+        'KeymapEditorToolStripMenuItem
+        '
+        Me.KeymapEditorToolStripMenuItem.Name = "KeymapEditorToolStripMenuItem"
+        Me.KeymapEditorToolStripMenuItem.Size = New System.Drawing.Size(212, 22)
+        Me.KeymapEditorToolStripMenuItem.Text = "Tastatur bearbeiten"
         '
         'LizenzToolStripMenuItem
         '
@@ -891,6 +898,7 @@ Partial Class Main
     Friend WithEvents lblRestliz As System.Windows.Forms.Label
     Friend WithEvents AdminToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OptionenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KeymapEditorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UserverwaltungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SchülerLehrerModusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LizenzToolStripMenuItem As System.Windows.Forms.ToolStripSeparator

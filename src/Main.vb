@@ -182,6 +182,7 @@ Public Class Main
         OptionenToolStripMenuItem.Text = gwF(OptionenToolStripMenuItem.Name)
         UserverwaltungToolStripMenuItem.Text = gwF(UserverwaltungToolStripMenuItem.Name)
         SchülerLehrerModusToolStripMenuItem.Text = gwF(SchülerLehrerModusToolStripMenuItem.Name)
+        KeymapEditorToolStripMenuItem.Text = gwF(KeymapEditorToolStripMenuItem.Name)
         LizenzToolStripMenuItem1.Text = gwF(LizenzToolStripMenuItem1.Name)
         HilfeToolStripMenuItem.Text = gwF(HilfeToolStripMenuItem.Name)
         InfoToolStripMenuItem1.Text = gwF(InfoToolStripMenuItem1.Name)
@@ -872,6 +873,11 @@ Public Class Main
 
     End Sub
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+
+    Private Sub KeymapEditorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KeymapEditorToolStripMenuItem.Click
+        KeymapEditor = Nothing
+        KeymapEditor.ShowDialog()
+    End Sub
 
     Private Sub OptionenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionenToolStripMenuItem.Click
         Optionen = Nothing
