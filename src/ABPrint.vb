@@ -187,17 +187,21 @@ Public Class ABPrint
         pic = objAb(PicToPrint).picVorschau.BackgroundImage 'Druck-Image mit Imgage aus Objekt befüllen
         pos = New System.Drawing.Point(e.MarginBounds.Left, e.MarginBounds.Top) 'Druckposition setzen
         'Druck-Image zeichnen
-        outRect = New Rectangle(0, 0, CInt(e.PageSettings.PrintableArea.Width), CInt(e.PageSettings.PrintableArea.Height - 5.0F))
+        ' Mono reports no printable area; the whole page stands in for it there.
+        Dim rctDruckbereich As RectangleF = e.PageSettings.PrintableArea
+        If rctDruckbereich.IsEmpty Then rctDruckbereich = e.PageBounds
+        outRect = New Rectangle(0, 0, CInt(rctDruckbereich.Width), CInt(rctDruckbereich.Height - 5.0F))
         g.DrawImage(pic, outRect)
         'Informationsschrift zeichnen
         fntArial10 = New Font("Arial", 10, FontStyle.Regular)
         ' If no name is entered, the footer uses the licence text instead.
         If Main.lxtMeinName.Text = "" Then
-            g.DrawString(gwC("txtGedrucktVon") & " " & Main.txtLizenz.Text, fntArial10, Brushes.Red, 5.0F, e.PageSettings.PrintableArea.Height - 15)
+            g.DrawString(gwC("txtGedrucktVon") & " " & Main.txtLizenz.Text, fntArial10, Brushes.Red, 5.0F, rctDruckbereich.Height - 15)
         Else
-            g.DrawString(gwC("txtGedrucktVon") & " " & Main.lxtMeinName.Text, fntArial10, Brushes.Red, 5.0F, e.PageSettings.PrintableArea.Height - 15)
+            g.DrawString(gwC("txtGedrucktVon") & " " & Main.lxtMeinName.Text, fntArial10, Brushes.Red, 5.0F, rctDruckbereich.Height - 15)
         End If
-        g.Dispose() 'Vektorobjekt freigeben
+        ' e.Graphics belongs to the print controller, which ends the page with it (Mono crashes if it
+        ' is disposed here).
     End Sub
 #End Region
 
