@@ -710,12 +710,12 @@ Public Class Main
     End Sub
 
     Private Sub TexteBearbeitenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TexteBearbeitenToolStripMenuItem.Click
-        Dim Edit As New TexteBearbeiten
+        TexteBearbeiten = Nothing
 
         ' Main stays hidden while the editor runs. Groups and texts are reloaded afterwards so
         ' edits appear, then the window fades in.
         Me.Visible = False
-        Edit.ShowDialog()
+        TexteBearbeiten.ShowDialog()
         LadeÜbungstextGruppen()
         LadeÜbungstexte()
 

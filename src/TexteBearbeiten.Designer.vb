@@ -95,10 +95,6 @@ Partial Class TexteBearbeiten
         '
         Me.ImageList.ImageStream = CType(resources.GetObject("ImageList.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList.TransparentColor = System.Drawing.Color.Transparent
-        Me.ImageList.Images.SetKeyName(0, "file")
-        Me.ImageList.Images.SetKeyName(1, "fileselected")
-        Me.ImageList.Images.SetKeyName(2, "folder")
-        Me.ImageList.Images.SetKeyName(3, "folderselected")
         '
         'lstTexte
         '

@@ -49,6 +49,8 @@ Public Class TexteBearbeiten
         End If
 
         lstTexte.ImageList = ImageList
+        ' Node paths are taken apart with gblSla below.
+        lstTexte.PathSeparator = gblSla
         ladeVerzeichnisse(gblTextePfad)
 
         ' Save needs a text name. EnDiCmdSave applies the same rule later.
@@ -189,13 +191,13 @@ Public Class TexteBearbeiten
             End If
 
             strFileName = gblTextePfad & txtGewählterTextPfad.Text & gblSla & strNewTextName & ".txt"
-            ' Highscores live in one flat folder named group.text.highscore. For example, group
-            ' "Gruppe" and text "Lektion" give "Gruppe.Lektion.highscore", and a text outside any
-            ' group gives ".Lektion.highscore".
-            strHighscoreFileName = gblHighscorePfad & txtGewählterTextPfad.Text & "." & strNewTextName & ".highscore"
+            ' Highscores live in one flat folder named group.text.Highscore. For example, group
+            ' "Gruppe" and text "Lektion" give "Gruppe.Lektion.Highscore", and a text outside any
+            ' group gives ".Lektion.Highscore".
+            strHighscoreFileName = gblHighscorePfad & txtGewählterTextPfad.Text & "." & strNewTextName & ".Highscore"
         Else
             strFileName = gblTextePfad & txtGewählterTextPfad.Text & gblSla & fname & ".txt"
-            strHighscoreFileName = gblHighscorePfad & "." & fname & ".highscore"
+            strHighscoreFileName = gblHighscorePfad & "." & fname & ".Highscore"
             strNewTextName = fname
         End If
 
@@ -407,10 +409,10 @@ Public Class TexteBearbeiten
                     Dim ordner As New System.IO.DirectoryInfo(gblTextePfad & txtGewählterTextPfad.Text)
                     Dim strHighscorefile As String = ""
                     strSourceFile = Replace(strSourceFile, gblTextePfad, "")                            'Vorsicht Altbuch/Neubuch!
-                    strSourceFile = Replace(strSourceFile, ".txt", ".highscore")
+                    strSourceFile = Replace(strSourceFile, ".txt", ".Highscore")
                     For Each datei As System.IO.FileInfo In ordner.GetFiles("*.txt")
 
-                        strHighscorefile = gblHighscorePfad & Replace(strSourceFile, gblSla, ".") & "." & Replace(datei.Name, ".txt", ".highscore")
+                        strHighscorefile = gblHighscorePfad & Replace(strSourceFile, gblSla, ".") & "." & Replace(datei.Name, ".txt", ".Highscore")
                         If System.IO.File.Exists(strHighscorefile) Then
                             ' Highscore files of a group carry the group name as a prefix. Each
                             ' one found is moved to the same name with the new group name.
@@ -446,11 +448,11 @@ Public Class TexteBearbeiten
                     txtGewählterText.Text = e.Label
                     strSourceFile = Replace(strSourceFile, gblTextePfad, "")                            'Vorsicht Altbuch/Neubuch!
                     strDestinationFile = Replace(strDestinationFile, gblTextePfad, "")                  '!
-                    strSourceFile = Replace(strSourceFile, ".txt", ".highscore")
-                    strDestinationFile = Replace(strDestinationFile, ".txt", ".highscore")
+                    strSourceFile = Replace(strSourceFile, ".txt", ".Highscore")
+                    strDestinationFile = Replace(strDestinationFile, ".txt", ".Highscore")
                     ' Separators in the path below the texts folder become dots, giving the flat
                     ' highscore file name. Without any separator a leading dot is added, matching
-                    ' the ".Name.highscore" form SaveFile uses for texts outside a group.
+                    ' the ".Name.Highscore" form SaveFile uses for texts outside a group.
                     If InStr(strSourceFile, gblSla) > 0 Then
                         strSourceFile = gblHighscorePfad & Replace(strSourceFile, gblSla, ".")
                     Else
@@ -523,9 +525,9 @@ Public Class TexteBearbeiten
                 ladeVerzeichnisse(gblTextePfad)
                 Dim ordner As New System.IO.DirectoryInfo(gblHighscorePfad)
                 Dim strHighscoreFile As String = ""
-                For Each datei As System.IO.FileInfo In ordner.GetFiles("*.highscore")
+                For Each datei As System.IO.FileInfo In ordner.GetFiles("*.Highscore")
                     ' Highscore files starting with "<group>." belong to the deleted group. For
-                    ' example, "Gruppe.Lektion.highscore" belongs to "Gruppe".
+                    ' example, "Gruppe.Lektion.Highscore" belongs to "Gruppe".
                     If datei.Name.Substring(0, Len(txtGewählterTextPfad.Text & ".")) = txtGewählterTextPfad.Text & "." Then
                         strHighscoreFile = gblHighscorePfad & datei.Name
                     End If
@@ -542,7 +544,7 @@ Public Class TexteBearbeiten
                 ladeVerzeichnisse(gblTextePfad)
 
                 strDeleteFile = Replace(strDeleteFile, gblTextePfad, "")
-                strDeleteFile = strDeleteFile & ".highscore"
+                strDeleteFile = strDeleteFile & ".Highscore"
                 If InStr(strDeleteFile, gblSla) > 0 Then
                     strDeleteFile = gblHighscorePfad & Replace(strDeleteFile, gblSla, ".")
                 Else
@@ -617,8 +619,8 @@ Public Class TexteBearbeiten
 
             strSourceFile = Replace(strSourceFile, gblTextePfad, "")                            'Vorsicht Altbuch/Neubuch!
             gblMovePath = Replace(gblMovePath, gblTextePfad, "")                            'Vorsicht Altbuch/Neubuch!
-            strSourceFile = Replace(strSourceFile, ".txt", ".highscore")
-            gblMovePath = Replace(gblMovePath, ".txt", ".highscore")
+            strSourceFile = Replace(strSourceFile, ".txt", ".Highscore")
+            gblMovePath = Replace(gblMovePath, ".txt", ".Highscore")
             If InStr(strSourceFile, gblSla) > 0 Then
                 strSourceFile = gblHighscorePfad & Replace(strSourceFile, gblSla, ".")
             Else

@@ -17,6 +17,7 @@ Friend Module Umgebung
     ''' the settings, its licence check stays unstarted.
     ''' </summary>
     Public Sub Starte()
+        excAntwort = Nothing
         If Directory.Exists(Daten) Then Directory.Delete(Daten, True)
         Directory.CreateDirectory(Daten)
         File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "trainer.ini"), "[Config]" & vbCrLf & "TrainerIniPfad=" & Daten & "/trainer.ini" & vbCrLf)
@@ -28,6 +29,11 @@ Friend Module Umgebung
     End Sub
 
     ''' <summary>
+    ''' A failure inside an answer; the answered form is closed so the test goes on to report it.
+    ''' </summary>
+    Public excAntwort As Exception
+
+    ''' <summary>
     ''' Runs aktion once on the first open form whose name or type name is strForm, as soon as the
     ''' message loop (a modal dialog's too) shows it.
     ''' </summary>
@@ -37,7 +43,12 @@ Friend Module Umgebung
                                  For Each frm As Form In Application.OpenForms
                                      If (frm.Name = strForm Or frm.GetType.Name = strForm) And frm.Visible Then
                                          tim.Stop()
-                                         aktion(frm)
+                                         Try
+                                             aktion(frm)
+                                         Catch ex As Exception
+                                             excAntwort = ex
+                                             frm.Close()
+                                         End Try
                                          Exit For
                                      End If
                                  Next
@@ -86,6 +97,22 @@ Friend Module Umgebung
         Forms.Main = Nothing
         Forms.Main.Show()
         Forms.Main.lxtMeinName.Text = "Anna"
+    End Sub
+
+    ''' <summary>
+    ''' Opens a modal dialog through oeffne, runs aktion on it and closes it; a failure inside is
+    ''' raised here.
+    ''' </summary>
+    Public Sub InDialog(Of T As Form)(ByVal oeffne As Action, ByVal aktion As Action(Of T))
+        Dim bolGelaufen As Boolean = False
+        Antworte(GetType(T).Name, Sub(frm)
+                                      aktion(frm)
+                                      bolGelaufen = True
+                                      frm.Close()
+                                  End Sub)
+        oeffne()
+        If excAntwort IsNot Nothing Then Throw New Exception("In " & GetType(T).Name, excAntwort)
+        Assert.True(bolGelaufen)
     End Sub
 
     ''' <summary>
