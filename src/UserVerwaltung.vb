@@ -117,7 +117,7 @@ Public Class UserVerwaltung
                     ' The key is the path relative to the application folder. For example,
                     ' "C:\App\Bitmaps\Set\User\a.gif" becomes "Bitmaps\Set\User\a.gif", the same
                     ' form stored in the user file and checked in ladeUser.
-                    ImageList.Images.Add(Replace(fi.FullName, gblMyApplicationDirectoryPath & "\", ""), FileImage)
+                    ImageList.Images.Add(Replace(fi.FullName, gblMyApplicationDirectoryPath & gblSla, ""), FileImage)
                 Next
             End If
         Next

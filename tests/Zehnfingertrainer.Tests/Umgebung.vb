@@ -20,6 +20,8 @@ Friend Module Umgebung
         excAntwort = Nothing
         If Directory.Exists(Daten) Then Directory.Delete(Daten, True)
         Directory.CreateDirectory(Daten)
+        ' The per-user folder (Mono: XDG_CONFIG_HOME) lies in Daten too.
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Daten & "/config")
         File.WriteAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "trainer.ini"), "[Config]" & vbCrLf & "TrainerIniPfad=" & Daten & "/trainer.ini" & vbCrLf)
         File.WriteAllText(Daten & "/trainer.ini", "[Config]" & vbCrLf & "TextePfad=" & Daten & "/Texte/" & vbCrLf)
         Forms.StartLogo = Nothing
