@@ -37,22 +37,23 @@ Public Class DeklarationenTests
     End Sub
 
     <Fact>
-    Public Sub RegisterWeistEinenFalschenSchluesselAb()
-        Umgebung.Starte()
+    Public Sub LizenzWeistEinenFalschenSchluesselAb()
+        StarteMain()
         Dim strLizenz As String = If(File.Exists(gblLizenzdatPfad), File.ReadAllText(gblLizenzdatPfad), Nothing)
-        Forms.register.Show()
-        Forms.register.txtLizenzName.Text = "Schule"
-        Forms.register.TextBox1.Text = "25"
-        Forms.register.TextBox2.Text = "ABC"
-        Forms.register.TextBox3.Text = "DEF"
-        Forms.register.TextBox4.Text = "GHJ"
         Dim strMeldung As String = ""
-        AntworteMeldung("OK", Sub(s) strMeldung = s)
-        Forms.register.cmdFreischlaten.PerformClick()
+        InDialog(Of register)(Sub() Forms.Main.LizenzToolStripMenuItem1.PerformClick(),
+                              Sub(dlg)
+                                  dlg.txtLizenzName.Text = "Schule"
+                                  dlg.TextBox1.Text = "25"
+                                  dlg.TextBox2.Text = "ABC"
+                                  dlg.TextBox3.Text = "DEF"
+                                  dlg.TextBox4.Text = "GHJ"
+                                  AntworteMeldung("OK", Sub(s) strMeldung = s)
+                                  dlg.cmdFreischlaten.PerformClick()
+                              End Sub)
 
         Assert.Contains(GetWord("txtSchluesselFalsch", LoadLanguageFile("de", "register-Code")), strMeldung)
         Assert.Equal("", gblLizenzSchlüssel)
         Assert.Equal(strLizenz, If(File.Exists(gblLizenzdatPfad), File.ReadAllText(gblLizenzdatPfad), Nothing))
-        Forms.register.Close()
     End Sub
 End Class

@@ -13,6 +13,7 @@ Public Class StartTests
                                 dlg.txtUserName.Text = "Anna"
                                 dlg.cmdOK.PerformClick()
                             End Sub)
+        Forms.Anmeldung = Nothing
         Forms.Anmeldung.Show()
 
         Assert.Contains("Anna" & vbTab & "Bitmaps", File.ReadAllText(Daten & "/users.mem"))

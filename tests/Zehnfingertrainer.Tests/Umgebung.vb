@@ -18,6 +18,17 @@ Friend Module Umgebung
     ''' </summary>
     Public Sub Starte()
         excAntwort = Nothing
+        If Not bolExitHandler Then
+            bolExitHandler = True
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                SyncLock lstFormen
+                                                                    lstFormen.UnionWith(Application.OpenForms.Cast(Of Form))
+                                                                    For Each frm As Form In lstFormen
+                                                                        GC.SuppressFinalize(frm)
+                                                                    Next
+                                                                End SyncLock
+                                                            End Sub
+        End If
         If Directory.Exists(Daten) Then Directory.Delete(Daten, True)
         Directory.CreateDirectory(Daten)
         ' The per-user folder (Mono: XDG_CONFIG_HOME) lies in Daten too.
@@ -31,6 +42,13 @@ Friend Module Umgebung
     End Sub
 
     ''' <summary>
+    ''' Every form the tests met. Mono finalizes undisposed forms at exit and fails on dialogs
+    ''' whose owner is gone, so their finalizers are switched off then.
+    ''' </summary>
+    Private ReadOnly lstFormen As New HashSet(Of Form)
+    Private bolExitHandler As Boolean
+
+    ''' <summary>
     ''' A failure inside an answer; the answered form is closed so the test goes on to report it.
     ''' </summary>
     Public excAntwort As Exception
@@ -42,6 +60,9 @@ Friend Module Umgebung
     Public Sub Antworte(ByVal strForm As String, ByVal aktion As Action(Of Form))
         Dim tim As New Timer With {.Interval = 50}
         AddHandler tim.Tick, Sub()
+                                 SyncLock lstFormen
+                                     lstFormen.UnionWith(Application.OpenForms.Cast(Of Form))
+                                 End SyncLock
                                  For Each frm As Form In Application.OpenForms
                                      If (frm.Name = strForm Or frm.GetType.Name = strForm) And frm.Visible Then
                                          tim.Stop()
