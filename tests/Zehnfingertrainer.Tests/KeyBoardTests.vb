@@ -37,6 +37,7 @@ Public Class KeyBoardTests
         ' Meine Ergebnisse and Datei > Ergebnisse aktueller Text list the round.
         Assert.Contains(strZeile(0) & " | 01. Im Stall kl. (Grundstellung)", StatistikZeilen(Sub() Forms.Main.cmdMeineErgebnisse.PerformClick()))
         Assert.Contains("[Anna]", StatistikZeilen(Sub() Forms.Main.ErgebnisseAktuellerTextToolStripMenuItem.PerformClick()))
+        kb.Close()
     End Sub
 
     Private Function StatistikZeilen(ByVal öffne As Action) As String
@@ -73,6 +74,7 @@ Public Class KeyBoardTests
         Assert.Equal(1, gblFehler)
         Assert.Equal("Anna", ReadSettings(HighscoreDatei, "MTLFI", "User", ""))
         Assert.Contains(";MTLFI;", File.ReadAllText(gblHighscorePfad & "Anna.st"))
+        kb.Close()
     End Sub
 
     <Fact>

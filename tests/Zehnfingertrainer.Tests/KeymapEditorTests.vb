@@ -31,10 +31,13 @@ Public Class KeymapEditorTests
             Forms.Main.KeymapEditorToolStripMenuItem.PerformClick()
             Assert.NotEqual(strOriginal, File.ReadAllText(strKeymap))
 
-            Dim kb As New KeyBoard
-            GetType(KeyBoard).GetMethod("LoadKeyboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(kb, Nothing)
-            Assert.Equal(58, lstEditor.Count)
-            Assert.Equal(lstEditor, Tasten())
+            ' A trainer that is never shown: its class mode timer stays off.
+            Using kb As New KeyBoard
+                kb.timSLModus.Enabled = False
+                GetType(KeyBoard).GetMethod("LoadKeyboard", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(kb, Nothing)
+                Assert.Equal(58, lstEditor.Count)
+                Assert.Equal(lstEditor, Tasten())
+            End Using
         Finally
             File.WriteAllText(strKeymap, strOriginal)
         End Try

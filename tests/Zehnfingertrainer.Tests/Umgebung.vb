@@ -29,6 +29,10 @@ Friend Module Umgebung
                                                                 End SyncLock
                                                             End Sub
         End If
+        ' A trainer left open by an earlier test would react to this test's class mode file.
+        For Each kb As KeyBoard In Application.OpenForms.OfType(Of KeyBoard).ToList
+            kb.timSLModus.Enabled = False
+        Next
         If Directory.Exists(Daten) Then Directory.Delete(Daten, True)
         Directory.CreateDirectory(Daten)
         ' The per-user folder (Mono: XDG_CONFIG_HOME) lies in Daten too.
