@@ -196,6 +196,9 @@ Public Class StartLogo
             CorrDPI()
         End If
         Timer.Enabled = True
+        ' Restacks the child windows; under Mono the top controls (Zurück, licence data) stay
+        ' unpainted until their order is set once more.
+        lblMail.BringToFront()
 
     End Sub
     Sub CorrDPI()
