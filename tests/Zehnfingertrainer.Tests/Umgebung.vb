@@ -29,10 +29,16 @@ Friend Module Umgebung
                                                                 End SyncLock
                                                             End Sub
         End If
-        ' A trainer left open by an earlier test would react to this test's class mode file.
+        ' A trainer left by an earlier test would react to this test's class mode file: one left
+        ' open, and the default instance that the program's code created but never showed.
         For Each kb As KeyBoard In Application.OpenForms.OfType(Of KeyBoard).ToList
             kb.timSLModus.Enabled = False
         Next
+        Forms.KeyBoard = Nothing
+        ' libgdiplus can free a font twice when the finalizer thread deletes fonts while this thread
+        ' makes new ones; the fonts of earlier tests are finalized here, with this thread waiting.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         If Directory.Exists(Daten) Then Directory.Delete(Daten, True)
         Directory.CreateDirectory(Daten)
         ' The per-user folder (Mono: XDG_CONFIG_HOME) lies in Daten too.
