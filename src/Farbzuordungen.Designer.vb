@@ -48,7 +48,7 @@ Partial Class Farbzuordungen
         Me.txtBlue.BackColor = System.Drawing.Color.DimGray
         Me.txtBlue.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtBlue.Location = New System.Drawing.Point(88, 12)
-                Me.txtBlue.Name = "txtBlue"
+        Me.txtBlue.Name = "txtBlue"
         Me.txtBlue.ReadOnly = True
         Me.txtBlue.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
         Me.txtBlue.Size = New System.Drawing.Size(420, 52)
@@ -68,7 +68,7 @@ Partial Class Farbzuordungen
         Me.txtGray.BackColor = System.Drawing.Color.DimGray
         Me.txtGray.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtGray.Location = New System.Drawing.Point(88, 70)
-                Me.txtGray.Name = "txtGray"
+        Me.txtGray.Name = "txtGray"
         Me.txtGray.ReadOnly = True
         Me.txtGray.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
         Me.txtGray.Size = New System.Drawing.Size(420, 52)
@@ -88,7 +88,7 @@ Partial Class Farbzuordungen
         Me.txtGreen.BackColor = System.Drawing.Color.DimGray
         Me.txtGreen.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtGreen.Location = New System.Drawing.Point(88, 128)
-                Me.txtGreen.Name = "txtGreen"
+        Me.txtGreen.Name = "txtGreen"
         Me.txtGreen.ReadOnly = True
         Me.txtGreen.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
         Me.txtGreen.Size = New System.Drawing.Size(420, 52)
@@ -108,7 +108,7 @@ Partial Class Farbzuordungen
         Me.txtYellow.BackColor = System.Drawing.Color.DimGray
         Me.txtYellow.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtYellow.Location = New System.Drawing.Point(88, 186)
-                Me.txtYellow.Name = "txtYellow"
+        Me.txtYellow.Name = "txtYellow"
         Me.txtYellow.ReadOnly = True
         Me.txtYellow.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
         Me.txtYellow.Size = New System.Drawing.Size(420, 52)
@@ -128,7 +128,7 @@ Partial Class Farbzuordungen
         Me.txtPink.BackColor = System.Drawing.Color.DimGray
         Me.txtPink.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtPink.Location = New System.Drawing.Point(88, 244)
-                Me.txtPink.Name = "txtPink"
+        Me.txtPink.Name = "txtPink"
         Me.txtPink.ReadOnly = True
         Me.txtPink.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
         Me.txtPink.Size = New System.Drawing.Size(420, 52)
