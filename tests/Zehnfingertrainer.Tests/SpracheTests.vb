@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 Public Class SpracheTests
     <Fact>
     Public Sub JederSchluesselDesCodesStehtInSeinerSprachdatei()

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 Public Class StandInTests
     <Fact>
     Public Sub UpdatePruefungMeldetAktuellUndBietetNeuereVersionAn()

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 Public Class StatistikTests
     Private Sub Ergebnisse(ByVal oeffne As Action, ByVal aktion As Action(Of Statistik))
         InDialog(Of Statistik)(oeffne, aktion)

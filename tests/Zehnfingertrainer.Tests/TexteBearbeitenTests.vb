@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 Public Class TexteBearbeitenTests
     Private strLektion As String
 
