@@ -18,6 +18,7 @@ Public Class Farbzuordungen
             Dim strFarbe As String = lblFarben(i).Name.Substring(3)
             lblFarben(i).Text = gwC("txt" & strFarbe)
             txtFarben(i).ForeColor = FingerColor(strFarbe)
+            txtFarben(i).Clear()
             For intZeichen As Integer = 33 To &HFFFF
                 If GetColor(ChrW(intZeichen)) = strFarbe Then txtFarben(i).AppendText(ChrW(intZeichen) & " ")
             Next

@@ -587,7 +587,7 @@ Public Class Main
         strBchst = Replace(strBchst, vbLf, "")
 
         For i = 1 To Len(strBchst)
-            rnd_neu = Int((Len(strBchst) - i + 1) * Rnd + 1)
+            rnd_neu = Int(Len(strBchst) * Rnd + 1)
 
             ' Keeps the position within 1 to the current length, so Mid always gets a valid start.
             If rnd_neu < 1 Then rnd_neu = 1

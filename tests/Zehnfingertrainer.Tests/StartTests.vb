@@ -22,4 +22,23 @@ Public Class StartTests
         Assert.Equal(File.ReadAllText(AppDomain.CurrentDomain.BaseDirectory & "/Texte-Fix/01 Reihen (ab Mittellinie)/01. Im Stall kl. (Grundstellung).txt"), Forms.Main.txtÜbungstext.Text)
         Assert.Equal(2, Forms.Main.lstÜbungstexte.Items.Count)
     End Sub
+
+    <Fact>
+    Public Sub MixTextMischtDenGanzenTextUndAbwaehlenLaedtIhnNeu()
+        StarteMain()
+        Dim strOriginal As String = Forms.Main.txtÜbungstext.Text
+        Dim strText As String = "0123456789abcdefghijklmnopqrstuvwxyz"
+        ' The text is in character order. Three draws: each keeps every character, and none leaves
+        ' its second half in order.
+        For i As Integer = 1 To 3
+            Forms.Main.txtÜbungstext.Text = strText
+            Forms.Main.chkMixText.Checked = True
+            Dim strGemischt As String = Forms.Main.txtÜbungstext.Text
+            Assert.Equal(strText, String.Concat(strGemischt.OrderBy(Function(c) c)))
+            Dim strHinten As String = strGemischt.Substring(18)
+            Assert.NotEqual(String.Concat(strHinten.OrderBy(Function(c) c)), strHinten)
+            Forms.Main.chkMixText.Checked = False
+            Assert.Equal(strOriginal, Forms.Main.txtÜbungstext.Text)
+        Next
+    End Sub
 End Class
