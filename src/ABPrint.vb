@@ -15,7 +15,7 @@ Public Class ABPrint
 
 #Region "Allgemein"
     Private Sub ABPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim bmp As Bitmap, fs As System.IO.FileStream, intF As Integer, Pf1 As Integer, Pf2 As Integer
+        Dim bmp As Bitmap, intF As Integer, Pf1 As Integer, Pf2 As Integer
 
         strWordsStringForm = LoadLanguageFile(gblLanguage, Name & "-Form")
         strWordsStringCode = LoadLanguageFile(gblLanguage, Name & "-Code")
@@ -67,9 +67,8 @@ Public Class ABPrint
 
             ' A missing file leaves that preview without a background image.
             If System.IO.File.Exists(strF) Then     'wenn die dateien vorhanden sind,
-                fs = New System.IO.FileStream(strF, IO.FileMode.Open, IO.FileAccess.Read)
-                bmp = New Bitmap(fs)            'Bild ins jeweilige Arbeitsblatt funkt.
-                fs.Close()                      'Datei schliessen
+                ' The bitmap keeps its stream; a copy in memory leaves the file closed.
+                bmp = New Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strF)))  'Bild ins jeweilige Arbeitsblatt funkt.
                 objAb(intF).picVorschau.BackgroundImage = bmp
             End If
             Pf2 = Pf2 + 1                           'Hochzähler
@@ -191,7 +190,8 @@ Public Class ABPrint
         Dim rctDruckbereich As RectangleF = e.PageSettings.PrintableArea
         If rctDruckbereich.IsEmpty Then rctDruckbereich = e.PageBounds
         outRect = New Rectangle(0, 0, CInt(rctDruckbereich.Width), CInt(rctDruckbereich.Height - 5.0F))
-        g.DrawImage(pic, outRect)
+        ' A sheet whose file is missing has no picture; only its footer is printed.
+        If pic IsNot Nothing Then g.DrawImage(pic, outRect)
         'Informationsschrift zeichnen
         fntArial10 = New Font("Arial", 10, FontStyle.Regular)
         ' If no name is entered, the footer uses the licence text instead.
@@ -200,6 +200,7 @@ Public Class ABPrint
         Else
             g.DrawString(gwC("txtGedrucktVon") & " " & Main.lxtMeinName.Text, fntArial10, Brushes.Red, 5.0F, rctDruckbereich.Height - 15)
         End If
+        fntArial10.Dispose()
         ' e.Graphics belongs to the print controller, which ends the page with it (Mono crashes if it
         ' is disposed here).
     End Sub

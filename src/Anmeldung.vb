@@ -142,7 +142,7 @@ Public Class Anmeldung
         'Check for the existing Userfile
         'And load the Users to the ListView
         If File.Exists(gblUserFilePfad) = True Then
-            Dim objReader As New StreamReader(gblUserFilePfad, Encoding.Default)
+            Using objReader As New StreamReader(gblUserFilePfad, Encoding.Default)
             lstUser.Items.Clear()
 
             Do Until objReader.EndOfStream
@@ -174,7 +174,7 @@ Public Class Anmeldung
                 End If
 
             Loop
-            objReader.Close()
+            End Using
 
         End If
 

@@ -56,9 +56,8 @@ Public Class KeyBoard
         Dim strPic As String = gblMyApplicationDirectoryPath & gblSla & "Bitmaps" & gblSla & gblSchema & gblSla & "overlay.png"
 
         If File.Exists(strPic) Then
-            Dim Dateipfad As New FileStream(strPic, FileMode.Open, FileAccess.Read)
-            Dim picTemp As Bitmap = New Bitmap(Dateipfad)
-            Dateipfad.Close()
+            ' The bitmap keeps its stream; a copy in memory leaves the file closed.
+            Dim picTemp As Bitmap = New Bitmap(New MemoryStream(File.ReadAllBytes(strPic)))
 
             PicTastaturOverlay.BackgroundImage = picTemp
         End If
@@ -191,6 +190,8 @@ Public Class KeyBoard
             End If
         End While
         sr.Close()
+        ' No header follows the last key, so its own size is applied here.
+        If intShapeWidth > 0 Then objKeyArray(intKeyNumber).SetSize(intShapeWidth, intShapeHeight, intShape)
         ' switch.dat is read in the system ANSI code page, while keymap.dat uses the StreamReader
         ' default, UTF-8.
         sr = New StreamReader(strPfadSwitch, System.Text.Encoding.Default)
@@ -240,6 +241,8 @@ Public Class KeyBoard
         objTextLine.Left = 16 / gblDpiCorX
         objTextLine.Top = 338
         objTextLine.Height = 33
+        ' Once here; every resize then scales the corrected height.
+        CorrDPI()
         objTextLine.Visible = False
 
         picClose.Width = picClose.Width / gblDpiCorX
@@ -327,14 +330,14 @@ Public Class KeyBoard
         'Zurücksetzen-Button
         cmdBack.Left = 590
         cmdBack.Top = 595
-        cmdBack.Height = cmdBack.Height / gblDpiCorX
-        cmdBack.Width = cmdBack.Width / gblDpiCorY
+        cmdBack.Height = cmdBack.Height / gblDpiCorY
+        cmdBack.Width = cmdBack.Width / gblDpiCorX
 
         'Neustart
         cmdRestart.Left = 470
         cmdRestart.Top = 595
-        cmdRestart.Height = cmdRestart.Height / gblDpiCorX
-        cmdRestart.Width = cmdRestart.Width / gblDpiCorY
+        cmdRestart.Height = cmdRestart.Height / gblDpiCorY
+        cmdRestart.Width = cmdRestart.Width / gblDpiCorX
 
         '----------------------------------------
         'Titelzeile 
@@ -417,7 +420,7 @@ Public Class KeyBoard
         objLine(9).Top = objLine(8).Top
         objLine(9).Width = intBreite
         objLine(9).Left = objLine(8).Left + objLine(8).Width - intBreite
-        objLine(9).Height = objShape.Height - objLine(9).Top + 5
+        objLine(9).Height = objShape.Top + objShape.Height - objLine(9).Top + 5
 
         For intLoop As Integer = 1 To 9
             objLine(intLoop).BackColor = Color.Black
@@ -598,8 +601,6 @@ Public Class KeyBoard
             ' rounding can add up over many resizes.
             meX = Me.Width
             meY = Me.Height
-
-            CorrDPI()
 
             'Das Formular und die Tastatur nach vorne holen
             Me.BringToFront()
@@ -874,8 +875,11 @@ Public Class KeyBoard
                 End If
             Next
             MsgBox(gwC("txtMsgCaps"), MsgBoxStyle.Information, gwC("txtAchtung"))
-            objKeyArray(intLoop).shaKey.BackColor = Color.Red
-            objKeyArray(intLoop).shaKey.Visible = False
+            ' Past the last key when the keymap has no Caps Lock key.
+            If intLoop <= gblKeyCount Then
+                objKeyArray(intLoop).shaKey.BackColor = Color.Red
+                objKeyArray(intLoop).shaKey.Visible = False
+            End If
 
         End If
 

@@ -6,9 +6,14 @@ Public Class KeymapEditor
         Dim i As Integer
 
         Dim n As Integer
-        reihen = CType(InputBox("Wieviele Reihen?", "Tastenreihen", "6"), Integer)
-        spalten = CType(InputBox("Wieviele Spalten?", "Tastenspalten", "17"), Integer)
-      
+        reihen = CType(Val(InputBox("Wieviele Reihen?", "Tastenreihen", "6")), Integer)
+        spalten = CType(Val(InputBox("Wieviele Spalten?", "Tastenspalten", "17")), Integer)
+        ' A cancelled or empty prompt makes no keys and keeps those on the form.
+        If reihen = 0 Or spalten = 0 Then Exit Sub
+        ' The new keys replace those already on the form.
+        For Each objKey As clKey In Controls.OfType(Of clKey).ToList
+            objKey.Dispose()
+        Next
         For n = 1 To spalten
             For j As Integer = 1 To reihen
                 ' Keys are numbered row by row: with 17 columns, row 2 column 3 gets 17*1+3 = 20.
@@ -41,11 +46,12 @@ Public Class KeymapEditor
         Dim strPfad As String
         Dim i As Integer
         strPfad = My.Application.Info.DirectoryPath & "\keymap.dat"
-        Dim File As StreamWriter = New StreamWriter(strPfad, False, Encoding.Default)
+        ' UTF-8, as the trainer and Laden read the file.
+        Using File As StreamWriter = New StreamWriter(strPfad, False, New UTF8Encoding(False))
         For i = 1 To gblKeyCount
             If objKeyArray(i).PicKey.Visible = True Then
-                ' The header carries the key number used as the array index on load, so hidden
-                ' keys leave gaps in the numbering.
+                ' The header carries the key number used as the array index on load; removing a
+                ' key renumbers the keys after it, so the visible keys count up without gaps.
                 File.WriteLine("[" & objKeyArray(i).txtNummer.Text + "]")
                 File.WriteLine("Value=" & objKeyArray(i).txtText.Text)
                 File.WriteLine("Height=" & objKeyArray(i).Height.ToString)
@@ -81,7 +87,7 @@ Public Class KeymapEditor
         ' Frame is written after all keys and is read under the current key, so it is only taken
         ' if at least one header precedes it.
         File.WriteLine("Frame=" & txtFrameSpace.Text)
-        File.Close()
+        End Using
         MsgBox("Die Keymap wurde gespeichert: " & strPfad)
     End Sub
 
@@ -93,7 +99,11 @@ Public Class KeymapEditor
         gblSchema = "Tiere"
 
         strPfad = My.Application.Info.DirectoryPath & "\keymap.dat"
-        Dim File As StreamReader = New StreamReader(strPfad)
+        ' The keys of an earlier load or of Generieren make way for the loaded ones.
+        For Each objKey As clKey In Controls.OfType(Of clKey).ToList
+            objKey.Dispose()
+        Next
+        Using File As StreamReader = New StreamReader(strPfad)
         While File.EndOfStream = False
             Dim line As String = File.ReadLine()
             Dim temp As String = line
@@ -187,7 +197,9 @@ Public Class KeymapEditor
                 End If
             End If
         End While
-        File.Close()
+        End Using
+        ' No header follows the last key, so its own size is applied here.
+        If Width > 0 Then objKeyArray(SchlüsselNummer).SetSize(Width, Height, gblShapeWidth)
         ' Sending keys to the back from the highest number down leaves key 1 rearmost. The frame
         ' is sent back after this, so it ends up behind every key.
         For i = gblKeyCount To 1 Step -1
@@ -266,6 +278,7 @@ Public Class KeymapEditor
 
     Private Sub cmdScale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdScale.Click
         Dim n As Integer
+        If Not IsNumeric(txtScale.Text) Then Exit Sub
         For n = 1 To gblKeyCount
             ' Positions scale from the form origin and each click compounds: at 150, Left 70
             ' becomes 105. A value of 100 leaves everything unchanged.

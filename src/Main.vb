@@ -62,7 +62,7 @@ Public Class Main
 
         Try
             ' Each root has its own Try, so a missing root does not stop the other from being
-            ' read. A group folder present in both roots is added twice.
+            ' read. A group folder present in both roots is listed once.
             dirInfo1 = New System.IO.DirectoryInfo(gblTextePfadFix)
             strs = dirInfo1.GetDirectories("*")
             For Each di In strs
@@ -84,7 +84,7 @@ Public Class Main
             strs = dirInfo1.GetDirectories("*")
             For Each di In strs
 
-                cmbÜbungstextgruppe.Items.Add(di.Name)
+                If Not cmbÜbungstextgruppe.Items.Contains(di.Name) Then cmbÜbungstextgruppe.Items.Add(di.Name)
                 cmbÜbungstextgruppe.Text = gblÜbungstextgruppe
             Next di
 
@@ -328,15 +328,13 @@ Public Class Main
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
     Sub LoadBackgroundImage()
 
-        Dim myStream As System.IO.FileStream
         Dim bm As System.Drawing.Bitmap
         Dim strbackimagePfad As String
 
         strbackimagePfad = gblMyApplicationDirectoryPath & gblSla & "Bitmaps" & gblSla & gblSchema & gblSla & "menu.png"
         If System.IO.File.Exists(strbackimagePfad) Then
-            myStream = New System.IO.FileStream(strbackimagePfad, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            bm = New System.Drawing.Bitmap(myStream)
-            myStream.Close()
+            ' The bitmap keeps its stream; a copy in memory leaves the file closed.
+            bm = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strbackimagePfad)))
             Me.BackgroundImage = bm
 
 
@@ -499,7 +497,6 @@ Public Class Main
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
 
     Public Sub cmdMausTrainer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMausTrainer.Click
-        ' gblColorTextline is not set here, so it keeps the value of the last mode that set it.
         CmdBgReset()
         cmdMausTrainer.ForeColor = Color.Red
 
@@ -507,6 +504,7 @@ Public Class Main
         gblShapeOn = True
         gblFiguren = "TRUE"
         gblModus = "MTL"
+        gblColorTextline = True
         gblLstÜbung = "MTLFI"
         WriteSettings(glbSessionIniPfad, lxtMeinName.Text, "lstÜbung", gblLstÜbung)
 
@@ -555,6 +553,7 @@ Public Class Main
         gblFiguren = "TRUE"
         gblModus = "MTS"
 
+        gblColorTextline = False
         gblLstÜbung = "MTSGE"
         WriteSettings(glbSessionIniPfad, lxtMeinName.Text, "lstÜbung", gblLstÜbung)
         StartTrainer(gwC("txtMT"), gwC("txtLoadMT"))
@@ -660,10 +659,10 @@ Public Class Main
 
         ' All four top menus take the size computed from the Bearbeiten entry.
         intfontsize = BearbeitenToolStripMenuItem.Font.Size * telY
-        BearbeitenToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI; ", intfontsize, FontStyle.Bold)
-        DateiToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI; ", intfontsize, FontStyle.Bold)
-        HilfeToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI; ", intfontsize, FontStyle.Bold)
-        AdminToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI; ", intfontsize, FontStyle.Bold)
+        BearbeitenToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", intfontsize, FontStyle.Bold)
+        DateiToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", intfontsize, FontStyle.Bold)
+        HilfeToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", intfontsize, FontStyle.Bold)
+        AdminToolStripMenuItem.Font = New System.Drawing.Font("Segoe UI", intfontsize, FontStyle.Bold)
 
         ' Placed 60 pixels left of the minimize picture instead of being scaled, so it stays clear
         ' of the window buttons.
@@ -932,11 +931,8 @@ Public Class Main
     End Sub
 
     Private Sub OnlineUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnlineUpdateToolStripMenuItem.Click
-        ' RunWorkerAsync throws InvalidOperationException while the worker is still busy.
-        BackgroundWorker.RunWorkerAsync()
-    End Sub
-    '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-    Private Sub BackgroundWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker.DoWork
+        ' The dialog belongs to this thread and is modal, so the menu stays shut while it runs; its
+        ' own worker does the download.
         OnlineUpdateStart = Nothing
         OnlineUpdateStart.ShowDialog()
     End Sub

@@ -69,6 +69,10 @@ Partial Class OnlineUpdateStart
     Me.ProgressBar.Size = New System.Drawing.Size(372, 23)
     Me.ProgressBar.TabIndex = 4
     '
+    'BackgroundWorker
+    '
+    Me.BackgroundWorker.WorkerSupportsCancellation = True
+    '
     'OnlineUpdateStart
     '
     Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)

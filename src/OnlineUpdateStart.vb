@@ -58,12 +58,13 @@ Public Class OnlineUpdateStart
     Dim bResult As Boolean
 
     Dim iURI As Uri = Nothing
+    Dim response As HttpWebResponse = Nothing
 
     Uri.TryCreate(sURL, UriKind.Absolute, iURI)
 
     Try
       Dim request As HttpWebRequest = CType(HttpWebRequest.Create(iURI.AbsoluteUri), HttpWebRequest)
-      Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
+      response = CType(request.GetResponse(), HttpWebResponse)
 
       objfile = New FileStream(Path.Combine(strFolder, strFile), FileMode.Create)
       objBinaryReader = New BinaryReader(response.GetResponseStream())
@@ -77,15 +78,19 @@ Public Class OnlineUpdateStart
 
       Loop While iReadCount <> Nothing
 
-      'Run a cleanup of objects used.
-      objBinaryWriter.Close()
-      objBinaryReader.Close()
-      objfile.Close()
       bResult = True
 
     Catch ex As Exception
       bResult = False
+    Finally
+      'Run a cleanup of objects used.
+      If objBinaryWriter IsNot Nothing Then objBinaryWriter.Close()
+      If objBinaryReader IsNot Nothing Then objBinaryReader.Close()
+      If objfile IsNot Nothing Then objfile.Close()
+      If response IsNot Nothing Then response.Close()
     End Try
+    ' A failed or broken transfer leaves no file, neither a part nor one of an earlier check.
+    If Not bResult Then File.Delete(Path.Combine(strFolder, strFile))
 
     Return bResult
   End Function
@@ -95,6 +100,8 @@ Public Class OnlineUpdateStart
     Dim versfileCurrent As String = Replace(gblVersion, "b", "", 1, , CompareMethod.Binary)
 
     DownloadItem("http://www.update-server.example/download-free/update/version-" & versfileCurrent & ".dat", versfileNext, gblUpdateExePfad)
+    ' Abbrechen ends the check: no message, no download, no start.
+    If BackgroundWorker.CancellationPending Then Exit Sub
 
     strNewversionFromServer = ReadSettings(gblUpdateExePfad & gblSla & versfileNext, "Trainer", "Version", "leer")
 
@@ -110,6 +117,7 @@ Public Class OnlineUpdateStart
             End Try
           End If
           DownloadItem("http://www.update-server.example/download-free/update/Zehnfingertrainer-OnlineUpdate.exe", "Zehnfingertrainer-OnlineUpdate.exe", gblUpdateExePfad)
+          If BackgroundWorker.CancellationPending Then Exit Sub
           If IO.File.Exists(gblUpdateExePfad & gblSla & "Zehnfingertrainer-OnlineUpdate.exe") Then
 
             Dim update As String = gblUpdateExePfad & gblSla & "Zehnfingertrainer-OnlineUpdate.exe"
@@ -142,6 +150,7 @@ Public Class OnlineUpdateStart
   End Sub
 
   Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+    BackgroundWorker.CancelAsync()
     Me.Close()
 
   End Sub

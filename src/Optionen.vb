@@ -168,7 +168,7 @@ Public Class Optionen
                 ' The last 7 characters are compared with separator, base name and separator. This
                 ' only fits a five-letter base name like the "Texte" appended below. Case is
                 ' ignored.
-                If UCase(gblTextePfad.Substring(Len(gblTextePfad) - 7)) <> UCase(gblSla & glbBaseTexte & gblSla) Then
+                If UCase(Strings.Right(gblTextePfad, 7)) <> UCase(gblSla & glbBaseTexte & gblSla) Then
                     gblTextePfad &= "Texte" & gblSla
                 End If
                 gblÜbungstexteIn = gblTextePfad
@@ -193,10 +193,11 @@ Public Class Optionen
                 strNewTrainerIniIn = gblTrainerIniPfad
         End Select
 
-        ' The move is done as an overwriting copy followed by a delete. If the copy fails, the old
-        ' file stays and the error is ignored.
+        ' The move is done as an overwriting copy followed by a delete, into a folder made first if
+        ' need be. If the copy fails, the old file stays and the error is ignored.
         If strOldTrainerIniPfadFile <> gblTrainerIniPfad Then
             Try
+                Directory.CreateDirectory(Path.GetDirectoryName(gblTrainerIniPfad))
                 File.Copy(strOldTrainerIniPfadFile, gblTrainerIniPfad, True)
                 File.Delete(strOldTrainerIniPfadFile)
             Catch ex As Exception
@@ -216,7 +217,7 @@ Public Class Optionen
         If chkNetzwerkbetrieb.Checked = True Then
             Try
                 'trainer.ini kopieren
-                WriteSettings(gblMyApplicationDirectoryPath & gblSla & "trainer.ini", "Config", "TrainerIniPfad", strNewTrainerIniIn)
+                If Not WriteSettings(gblMyApplicationDirectoryPath & gblSla & "trainer.ini", "Config", "TrainerIniPfad", strNewTrainerIniIn) Then Throw New IOException()
                 'lizenz.dat kopieren
                 If Not File.Exists(gblMyApplicationDirectoryPath & gblSla & "lizenz.dat") Then
                     File.Copy(gblLizenzdatPfad, gblMyApplicationDirectoryPath & gblSla & "lizenz.dat", True)
@@ -224,11 +225,10 @@ Public Class Optionen
             Catch ex As Exception
                 chkNetzwerkbetrieb.Checked = False
                 MsgBox(gwC("txtNoNet") & vbCrLf & gwC("txtCheckRO"), MsgBoxStyle.Critical, gwC("txtError"))
-                ' Only the settings after this point are skipped. The path variables set above
-                ' keep their new values, and the caller still closes the dialog.
-                Exit Sub
+                ' The settings are then saved as without network mode, below.
             End Try
-        Else
+        End If
+        If chkNetzwerkbetrieb.Checked = False Then
             'trainer.ini kopieren
             WriteSettings(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & gblSla & "ZALNETOR" & gblSla & "Trainer" & gblSla & "trainer.ini", _
                     "Config", "TrainerIniPfad", strNewTrainerIniIn)
@@ -269,11 +269,11 @@ Public Class Optionen
         End If
 
 
-        ' The last 11 characters of the results path are removed to get back to its parent folder.
+        ' The results folder name and its separator are removed to get back to its parent folder.
         ' The session, user and mode files are built from that folder.
-        glbSessionIniPfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - 11) & "local.ini"
-        gblUserFilePfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - 11) & gblSla & "users.mem"
-        gblSLModePfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - 11) & "slmode.ini"
+        glbSessionIniPfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - Len(gblBaseErgebnisse) - 1) & "local.ini"
+        gblUserFilePfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - Len(gblBaseErgebnisse) - 1) & gblSla & "users.mem"
+        gblSLModePfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - Len(gblBaseErgebnisse) - 1) & "slmode.ini"
 
 
         gblSchema = cmbSchema.Text

@@ -102,9 +102,9 @@ Public Class Result
                 lblNeuerRekord.Visible = True
 
                 timBestErgebnisBlink.Enabled = True
-                txtMeineHighscore.Text = txtPunkte.Text
 
             End If
+            txtMeineHighscore.Text = txtPunkte.Text
             WriteSettings(strSettingsTest_FileName, Main.lxtMeinName.Text, gblLstÜbung, txtPunkte.Text)
         End If
 

@@ -25,8 +25,8 @@ Public Class SaveAsForm
         Call LadeGruppen()
 
 
-        ' Runs after LadeGruppen, so a non-empty path chosen in TexteBearbeiten replaces the last
-        ' folder name that LadeGruppen left in the group box.
+        ' Runs after LadeGruppen, so a non-empty path chosen in TexteBearbeiten replaces the ".."
+        ' that LadeGruppen left in the group box.
         If TexteBearbeiten.txtGewählterTextPfad.Text <> "" Then
             txtÜbungstextgruppe.Text = TexteBearbeiten.txtGewählterTextPfad.Text
         End If
@@ -42,6 +42,8 @@ Public Class SaveAsForm
         Tnode.SelectedImageKey = "folderselected"
         'Add new first node to TreeView 
         lstTexte.Nodes.Add(Tnode)
+        ' Until a folder is chosen, the group box holds "..", the top level.
+        txtÜbungstextgruppe.Text = Tnode.Text
 
         Dim Folder As DirectoryInfo = New DirectoryInfo(gblTextePfad)
         Dim Dir As DirectoryInfo() = Folder.GetDirectories("*")
@@ -50,9 +52,6 @@ Public Class SaveAsForm
             Tnode.ImageKey = "folder"
             Tnode.SelectedImageKey = "folderselected"
             lstTexte.Nodes.Add(Tnode)
-            ' Each pass overwrites the group box, so it ends on the last folder listed; with no
-            ' subfolders it keeps its previous text.
-            txtÜbungstextgruppe.Text = Tnode.Text
         Next
     End Sub
 

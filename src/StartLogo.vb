@@ -90,8 +90,8 @@ Public Class StartLogo
         gblTrainerIniIn = ReadSettings(gblTrainerIniPfad, "Config", "TrainerIniPfad", gwC("txtAll"))
 
 
-        ' The stored value is compared with translated words, so a value written under another
-        ' language falls to Case Else and is used as a literal path.
+        ' The stored value is compared with translated words. A custom location is the full path of
+        ' its trainer.ini; a word written under another language is none and counts as all users.
         Select Case gblTrainerIniIn
             Case gwC("txtAll")
                 gblTrainerIniPfad = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & gblSla & "ZALNETOR" & gblSla & "Trainer" & gblSla & "trainer.ini"
@@ -99,6 +99,7 @@ Public Class StartLogo
                 gblTrainerIniPfad = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & gblSla & "ZALNETOR" & gblSla & "Trainer" & gblSla & "trainer.ini"
             Case Else
                 gblTrainerIniPfad = gblTrainerIniIn
+                If Not gblTrainerIniIn.EndsWith("trainer.ini") Then gblTrainerIniPfad = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & gblSla & "ZALNETOR" & gblSla & "Trainer" & gblSla & "trainer.ini"
         End Select
 
         gblUpdateExePfad = System.IO.Path.GetDirectoryName(gblTrainerIniPfad)
@@ -126,6 +127,8 @@ Public Class StartLogo
                 gblTextePfad = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & gblSla & "ZALNETOR" & gblSla & "Trainer" & gblSla & glbBaseTexte & gblSla
             Case Else
                 gblTextePfad = gblÜbungstexteIn
+                ' A custom folder ends with a separator; a word of another language counts as per PC.
+                If Not gblÜbungstexteIn.EndsWith(gblSla) Then gblTextePfad = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & gblSla & "ZALNETOR" & gblSla & "Trainer" & gblSla & glbBaseTexte & gblSla
         End Select
 
         'Übungstexte anlegen
@@ -140,11 +143,11 @@ Public Class StartLogo
             Catch ex As Exception
             End Try
         End If
-        ' Cuts 11 characters, which matches "Ergebnisse" plus separator, e.g.
-        ' "C:\Data\Ergebnisse\" gives "C:\Data\local.ini".
-        glbSessionIniPfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - 11) + "local.ini"
+        ' Cuts the results folder name plus separator, e.g. "C:\Data\Ergebnisse\" gives
+        ' "C:\Data\local.ini".
+        glbSessionIniPfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - Len(gblBaseErgebnisse) - 1) + "local.ini"
         gblUserFilePfad = gblTrainerIniPfad.Substring(0, Len(gblTrainerIniPfad) - 11) & "users.mem"
-        gblSLModePfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - 11) & "slmode.ini"
+        gblSLModePfad = gblHighscorePfad.Substring(0, Len(gblHighscorePfad) - Len(gblBaseErgebnisse) - 1) & "slmode.ini"
         gblSchema = ReadSettings(gblTrainerIniPfad, "Config", "FigurenSchema", gblSchema)
         gblFehlerPunkte = ReadSettings(gblTrainerIniPfad, "Config", "FehlerPunkte", "25")
         gblLine = ReadSettings(gblTrainerIniPfad, "Config", "Linie", "true")

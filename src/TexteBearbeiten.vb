@@ -139,7 +139,7 @@ Public Class TexteBearbeiten
     ''' False when the caller must stop.
     ''' </summary>
     Function SaveCallback()
-        Dim intAnswer As Integer = MsgBox(gwC("txtAktuellenTextSpeichern"), MsgBoxStyle.YesNo, gwC("txtSpeichern"))
+        Dim intAnswer As Integer = MsgBox(gwC("txtAktuellenTextSpeichern"), MsgBoxStyle.YesNoCancel, gwC("txtSpeichern"))
         If intAnswer = vbCancel Then
             lstTexte.SelectedNode = lstTexte.Nodes(0)
             Return False
@@ -480,7 +480,8 @@ Public Class TexteBearbeiten
 
     Private Sub lstTexte_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstTexte.DoubleClick
         nodeClick = True                                                                    'Ansonsten Loeschung von Text
-        lstTexte.SelectedNode.BeginEdit()
+        ' An empty or just reloaded tree has no node to rename.
+        If lstTexte.SelectedNode IsNot Nothing Then lstTexte.SelectedNode.BeginEdit()
     End Sub
 
     Sub delHighscores(ByVal strHighscoreFile As String)
@@ -528,7 +529,7 @@ Public Class TexteBearbeiten
                 For Each datei As System.IO.FileInfo In ordner.GetFiles("*.Highscore")
                     ' Highscore files starting with "<group>." belong to the deleted group. For
                     ' example, "Gruppe.Lektion.Highscore" belongs to "Gruppe".
-                    If datei.Name.Substring(0, Len(txtGewählterTextPfad.Text & ".")) = txtGewählterTextPfad.Text & "." Then
+                    If InStr(datei.Name, txtGewählterTextPfad.Text & ".") = 1 Then
                         strHighscoreFile = gblHighscorePfad & datei.Name
                     End If
                     If System.IO.File.Exists(strHighscoreFile) Then System.IO.File.Delete(strHighscoreFile)

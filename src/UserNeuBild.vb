@@ -128,9 +128,9 @@ Partial Public Class UserNeuBild
 
                 'Ein Sicherheitstest, da es manchmal zu Fehlern kommt
                 Try
-                    ' The path is the application directory, gblSla and the image key; any failure
-                    ' keeps the old picture and does not stop the dialog from closing.
-                    Anmeldung.picMyImage.BackgroundImage = Image.FromFile(gblMyApplicationDirectoryPath & gblSla & lstUser.SelectedItems(0).ImageKey)
+                    ' The path is the application directory, gblSla and the chosen image key; any
+                    ' failure keeps the old picture and does not stop the dialog from closing.
+                    Anmeldung.picMyImage.BackgroundImage = Image.FromFile(gblMyApplicationDirectoryPath & gblSla & strFileName)
                 Catch ex As Exception
 
                 End Try

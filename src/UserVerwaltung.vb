@@ -47,7 +47,7 @@ Public Class UserVerwaltung
         Dim strzeile() As String
 
         If IO.File.Exists(gblUserFilePfad) Then
-            Dim sr As New IO.StreamReader(gblUserFilePfad, System.Text.Encoding.Default)
+            Using sr As New IO.StreamReader(gblUserFilePfad, System.Text.Encoding.Default)
             ' The list is cleared only when the file exists, so a missing file leaves the current
             ' entries in place.
             lstUser.Items.Clear()
@@ -70,7 +70,7 @@ Public Class UserVerwaltung
                     End If
                 End If
             Loop
-            sr.Close()
+            End Using
         End If
     End Sub
     ' **********************************************************************

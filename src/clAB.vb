@@ -27,8 +27,8 @@ Public Class clAB
         For myI = 0 To Me.Controls.Count - 1
             'Funktioniert nicht mit Tabstrip, listbox,
             Me.Controls(myI).Width = Me.Controls(myI).Width / myX
-            Me.Controls(myI).Height = Me.Controls(myI).Height / myX
-            Me.Controls(myI).Top = Me.Controls(myI).Top / myX
+            Me.Controls(myI).Height = Me.Controls(myI).Height / myY
+            Me.Controls(myI).Top = Me.Controls(myI).Top / myY
             Me.Controls(myI).Left = Me.Controls(myI).Left / myX
             ' The font size is truncated to an integer. When it reaches 0 the old font is kept.
             myToSize = Me.Controls(myI).Font.Size / myY

@@ -18,7 +18,6 @@ Public Partial Class clHand
 
     Public Sub loadHandimage()
         Dim objPic As Drawing.Bitmap
-        Dim objFileStream As FileStream
         Dim intPicNumber As Integer
         Dim strFile As String
         Dim strPic As String = ""
@@ -82,16 +81,17 @@ Public Partial Class clHand
         ' A missing picture leaves the current display unchanged.
         If Not System.IO.File.Exists(strFile) Then Exit Sub
 
-        objFileStream = New IO.FileStream(strFile, IO.FileMode.Open, IO.FileAccess.Read)
-        objPic = New Bitmap(objFileStream)
-        objFileStream.Close()
+        ' The bitmap keeps its stream; a copy in memory leaves the file closed.
+        objPic = New Bitmap(New MemoryStream(File.ReadAllBytes(strFile)))
 
         ' Numbers below 6, including 0, go to the left palm.
         If intPicNumber < 6 Then
+            If picHandFlächeLinks.BackgroundImage IsNot Nothing Then picHandFlächeLinks.BackgroundImage.Dispose()
             picHandFlächeLinks.BackgroundImage = objPic
             picHandFlächeLinks.Visible = True
             picHandFächeRechts.Visible = False
         Else
+            If picHandFächeRechts.BackgroundImage IsNot Nothing Then picHandFächeRechts.BackgroundImage.Dispose()
             picHandFächeRechts.BackgroundImage = objPic
             picHandFlächeLinks.Visible = False
             picHandFächeRechts.Visible = True

@@ -26,9 +26,8 @@ Public Class clKey
 
       Else
 
-         Dim stream As New System.IO.FileStream(PicturePath, IO.FileMode.Open, IO.FileAccess.Read)
-         Dim image As New System.Drawing.Bitmap(stream)
-         stream.Close()
+         ' The bitmap keeps its stream; a copy in memory leaves the file closed.
+         Dim image As New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(PicturePath)))
 
          PicKey.Image = image
       End If
@@ -110,12 +109,12 @@ Public Class clKey
 
       Dim ZNummer As Integer = CInt(Val(txtNummer.Text))
       Dim tstKey As Integer = CInt(Val(Me.Tag))
-      ' Each following key takes the running number, which only visible keys raise. This must run
-      ' before PicKey is hidden, or the next two keys would share a number. objKeyArray must reach
-      ' index gblKeyCount.
+      ' Each following key takes the running number, starting with this key's own, and only the
+      ' visible ones raise it, so the saved numbers have no gaps. objKeyArray must reach index
+      ' gblKeyCount.
       For i = tstKey To gblKeyCount - 1
          objKeyArray(i + 1).txtNummer.Text = ZNummer
-         If objKeyArray(i).PicKey.Visible Then ZNummer = ZNummer + 1
+         If objKeyArray(i + 1).PicKey.Visible Then ZNummer = ZNummer + 1
       Next
       SetSize(CInt(Val(txtBreite.Text)), CInt(Val(txtHöhe.Text)), gblShapeWidth)
       txtNummer.Visible = False

@@ -6,9 +6,8 @@ Public Class clPictureBox
         If Not File.Exists(PicturePath) Then
             Exit Sub
         End If
-        Dim PictureStream As New FileStream(PicturePath, FileMode.Open, FileAccess.Read)
-        Dim Image As New Bitmap(PictureStream)
-        PictureStream.Close()
+        ' The bitmap keeps its stream; a copy in memory leaves the file closed, also when it is no picture.
+        Dim Image As New Bitmap(New MemoryStream(File.ReadAllBytes(PicturePath)))
         ' Stretch fills the control whatever the picture's size.
         Me.BackgroundImageLayout = ImageLayout.Stretch
         Me.BackgroundImage = Image

@@ -18,7 +18,8 @@ Public Class clScore
     End Sub
 
     Sub resizeForm()
-        If meX = 0 Or meY = 0 Then
+        ' A control shrunk to nothing (a minimized parent) keeps its last size as the base.
+        If meX = 0 Or meY = 0 Or Me.Width = 0 Or Me.Height = 0 Then
             Exit Sub
         End If
 
@@ -35,15 +36,15 @@ Public Class clScore
         sha.Top = sha.Top * y
         sha.Left = sha.Left * x
 
-        ' Fonts follow height only: y = 2 turns 20.25 into Int(40.5) = 40.
-        Dim size As Integer = Int(txtText.Font.Size * y)
+        ' Fonts follow height only, unrounded: y = 2 turns 20.25 into 40.5.
+        Dim size As Single = txtText.Font.Size * y
         txtText.Width = txtText.Width * x
         txtText.Height = txtText.Height * y
         txtText.Top = txtText.Top * y
         txtText.Left = txtText.Left * x
         txtText.Font = New System.Drawing.Font("Microsoft Sans Serif", size, FontStyle.Regular)
 
-        size = Int(TextBox1.Font.Size * y)
+        size = TextBox1.Font.Size * y
         TextBox1.Width = TextBox1.Width * x
         TextBox1.Height = TextBox1.Height * y
         TextBox1.Top = TextBox1.Top * y

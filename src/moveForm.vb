@@ -47,6 +47,8 @@ Public Class moveForm
     End Sub
     '-------------------------------------------------------------
     Private Sub cmdMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMove.Click
+        ' Without a chosen group the dialog stays open.
+        If lstTexte.SelectedNode Is Nothing Then Exit Sub
         Dim gblMoveGroup As String = lstTexte.SelectedNode.Text & Deklarationen.gblSla
         If lstTexte.SelectedNode.Text = ".." Then
             ' ".." stands for the texts folder itself, so the text lands directly in gblTextePfad

@@ -19,16 +19,14 @@ Public Class overlay
 
     Public Sub LoadBackgroundImage()
         Dim bitBackGround As Bitmap
-        Dim fsIn As System.IO.FileStream
 
         Dim strImagePath As String
         strImagePath = gblMyApplicationDirectoryPath & gblSla & "Bitmaps" & gblSla & gblSchema & gblSla & "overlay2.jpg"
 
         ' If the theme has no overlay2.jpg, the plain gold background stays.
         If System.IO.File.Exists(strImagePath) Then
-            fsIn = New System.IO.FileStream(strImagePath, IO.FileMode.Open, IO.FileAccess.Read)
-            bitBackGround = New System.Drawing.Bitmap(fsIn)
-            fsIn.Close()
+            ' The bitmap keeps its stream; a copy in memory leaves the file closed.
+            bitBackGround = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strImagePath)))
             Me.BackgroundImage = bitBackGround
         End If
     End Sub
