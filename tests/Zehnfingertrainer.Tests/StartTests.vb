@@ -24,6 +24,29 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub WoerterUndOrdnernamenEinerAnderenSpracheGebenGueltigePfade()
+        Umgebung.Starte()
+        Dim strLangIni As String = AppDomain.CurrentDomain.BaseDirectory & "Lang/lang.ini"
+        Dim strLang As String = File.ReadAllText(strLangIni)
+        Dim strGemeinsam As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "/ZALNETOR/Trainer/"
+        Dim bolIniDa As Boolean = File.Exists(strGemeinsam & "trainer.ini")
+        ' Installed with another results folder name; the pointer beside the program holds the
+        ' word for all users in another language.
+        File.WriteAllText(strLangIni, strLang.Replace("Ergebnisse=Ergebnisse", "Ergebnisse=Resultate"))
+        File.WriteAllText(AppDomain.CurrentDomain.BaseDirectory & "trainer.ini", "[Config]" & vbCrLf & "TrainerIniPfad=All users" & vbCrLf)
+        Try
+            Forms.StartLogo = Nothing
+            Forms.StartLogo.Show()
+            Forms.StartLogo.Timer.Enabled = False
+            Assert.Equal({strGemeinsam & "trainer.ini", strGemeinsam & "Resultate/", strGemeinsam & "local.ini", strGemeinsam & "slmode.ini"}, {gblTrainerIniPfad, gblHighscorePfad, glbSessionIniPfad, gblSLModePfad})
+        Finally
+            File.WriteAllText(strLangIni, strLang)
+            If Directory.Exists(strGemeinsam & "Resultate") Then Directory.Delete(strGemeinsam & "Resultate", True)
+            If Not bolIniDa Then File.Delete(strGemeinsam & "trainer.ini")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MixTextMischtDenGanzenTextUndAbwaehlenLaedtIhnNeu()
         StarteMain()
         Dim strOriginal As String = Forms.Main.txtÜbungstext.Text

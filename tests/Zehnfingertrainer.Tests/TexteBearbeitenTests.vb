@@ -70,6 +70,20 @@ Public Class TexteBearbeitenTests
     Public Sub NeuerTextWirdInEineGruppeGespeichertUndUnterNeuemNamenNochmal()
         Vorbereiten()
         Bearbeite(Sub(dlg)
+                      ' Saved without choosing a folder: the top level, as ".." in the dialog says.
+                      dlg.cmdNeuerText.PerformClick()
+                      dlg.txtÜbungstext.Text = "oben"
+                      Dim strGruppe As String = ""
+                      Antworte("SaveAsForm", Sub(frm)
+                                                 Dim dlgSpeichern As SaveAsForm = frm
+                                                 strGruppe = dlgSpeichern.txtÜbungstextgruppe.Text
+                                                 dlgSpeichern.txtTextName.Text = "Oben"
+                                                 dlgSpeichern.cmdSave.PerformClick()
+                                             End Sub)
+                      dlg.cmdSaveAs.PerformClick()
+                      Assert.Equal("..", strGruppe)
+                      Assert.Equal("oben", File.ReadAllText(gblTextePfad & "Oben.txt"))
+
                       dlg.cmdNeuerText.PerformClick()
                       dlg.txtÜbungstext.Text = "das fass"
                       Antworte("SaveAsForm", Sub(frm)
@@ -82,7 +96,6 @@ Public Class TexteBearbeitenTests
                       Assert.Equal("das fass", File.ReadAllText(gblTextePfad & "Lehrer/Neu.txt"))
 
                       ' Save As again offers the text's group and takes a new name.
-                      Dim strGruppe As String = ""
                       Antworte("SaveAsForm", Sub(frm)
                                                  Dim dlgSpeichern As SaveAsForm = frm
                                                  strGruppe = dlgSpeichern.txtÜbungstextgruppe.Text
@@ -94,15 +107,18 @@ Public Class TexteBearbeitenTests
                       Assert.Equal("das fass", File.ReadAllText(gblTextePfad & "Lehrer/Kopie.txt"))
                   End Sub)
 
-        ' Main lists the new texts.
+        ' Main lists the new texts; one at the top level shows in every group.
         Forms.Main.cmbÜbungstextgruppe.Text = "Lehrer"
-        Assert.Equal({"Kopie", "Neu"}, Forms.Main.lstÜbungstexte.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(t) t))
+        Assert.Equal({"Kopie", "Neu", "Oben"}, Forms.Main.lstÜbungstexte.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(t) t))
     End Sub
 
     <Fact>
     Public Sub UmbenannterTextUndUmbenannteGruppeNehmenIhreHighscoresMit()
         Vorbereiten()
         Bearbeite(Sub(dlg)
+                      ' A double click with no node selected renames nothing.
+                      dlg.lstTexte.SelectedNode = Nothing
+                      Rufe(dlg, "lstTexte_DoubleClick")
                       Umbenennen(dlg, "Eltern/Lektion", "Lektion 2")
                       Assert.True(File.Exists(gblTextePfad & "Eltern/Lektion 2.txt"))
                       Assert.False(File.Exists(strLektion))
@@ -125,6 +141,10 @@ Public Class TexteBearbeitenTests
                       Klicke(dlg, "Eltern/Lektion")
                       Antworte("moveForm", Sub(frm)
                                                Dim dlgVerschieben As moveForm = frm
+                                               ' Without a chosen group the dialog stays open.
+                                               dlgVerschieben.lstTexte.SelectedNode = Nothing
+                                               dlgVerschieben.cmdMove.PerformClick()
+                                               Assert.True(dlgVerschieben.Visible)
                                                dlgVerschieben.lstTexte.SelectedNode = dlgVerschieben.lstTexte.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Lehrer")
                                                dlgVerschieben.cmdMove.PerformClick()
                                            End Sub)
