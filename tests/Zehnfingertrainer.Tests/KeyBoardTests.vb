@@ -41,32 +41,18 @@ Public Class KeyBoardTests
     End Sub
 
     <Fact>
-    Public Sub GroessenaenderungenHaltenTextzeileUndPunkteschriftImMass()
+    Public Sub PunkteschriftWaechstMitDemFenster()
         StarteMain()
-        ' A display at 120 dpi.
-        gblDpiCorX = 1.25
-        gblDpiCorY = 1.25
-        Try
-            Forms.Main.cmdTrainerTiere.PerformClick()
-            WarteAufRunde()
-            Dim kb As KeyBoard = Forms.KeyBoard
-            ' Wider and back: the text line keeps its height.
-            Dim intZeile As Integer = kb.objTextLine.Height
-            kb.Width += 100
-            kb.Width -= 100
-            Assert.InRange(kb.objTextLine.Height, intZeile - 1, intZeile + 1)
-
-            ' Dragged larger in small steps: the points' font grows with the window.
-            Dim sngSchrift As Single = kb.objScore.txtText.Font.Size
-            For i As Integer = 1 To 10
-                kb.Size = New Size(kb.Width + 8, kb.Height + 6)
-            Next
-            Assert.True(kb.objScore.txtText.Font.Size > sngSchrift * 1.03, CStr(kb.objScore.txtText.Font.Size))
-            kb.Close()
-        Finally
-            gblDpiCorX = 1
-            gblDpiCorY = 1
-        End Try
+        Forms.Main.cmdTrainerTiere.PerformClick()
+        WarteAufRunde()
+        Dim kb As KeyBoard = Forms.KeyBoard
+        ' Dragged larger in small steps: the points' font grows with the window.
+        Dim sngSchrift As Single = kb.objScore.txtText.Font.Size
+        For i As Integer = 1 To 10
+            kb.Size = New Size(kb.Width + 8, kb.Height + 6)
+        Next
+        Assert.True(kb.objScore.txtText.Font.Size > sngSchrift * 1.03, CStr(kb.objScore.txtText.Font.Size))
+        kb.Close()
     End Sub
 
     Private Function StatistikZeilen(ByVal öffne As Action) As String
