@@ -87,8 +87,8 @@ Public Class ABPrint
             ' x is the old width over the new width, so dividing by x scales proportionally. For
             ' example, growing from 554 to 609 gives x of about 0.91, and a control 100 wide
             ' becomes about 110 wide.
-            x = CDbl(meX / Me.Width)                'Größenverhältnis berechnen
-            y = CDbl(meY / Me.Height)
+            x = meX / Me.Width                'Größenverhältnis berechnen
+            y = meY / Me.Height
             For intI = 0 To Controls.Count - 1      'Controls anpassen
                 Me.Controls(intI).Width = CInt(Me.Controls(intI).Width / x)                         'Skalieren
                 Me.Controls(intI).Height = CInt(Me.Controls(intI).Height / y)

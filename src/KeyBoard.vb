@@ -27,7 +27,7 @@ Public Class KeyBoard
         cmdRestart.Text = gwF(cmdRestart.Name)
         cmdBack.Text = gwF(cmdBack.Name)
         'Caption des Formulars setzen
-        Me.Text = CStr(gwF(Me.Name))
+        Me.Text = gwF(Me.Name)
 
         'Neues Handobjekt anlegen
         objHand = Nothing

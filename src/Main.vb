@@ -827,7 +827,7 @@ Public Class Main
 
         ' A missing Übung key defaults to TTRFI, and an unknown code starts nothing. Going through
         ' the button handlers sets the same globals and saved mode as a manual start.
-        Select Case CStr(ReadSettings(gblSLModePfad, "SLMode", "Übung", "TTRFI"))
+        Select Case ReadSettings(gblSLModePfad, "SLMode", "Übung", "TTRFI")
             Case "TTRFI"
                 Call cmdTrainerTiere_Click(sender, e)
 
@@ -1046,7 +1046,7 @@ Public Class Main
         Try
             ' Clicking where no item is selected makes SelectedItems(0) throw, and the empty Catch
             ' keeps the previous text.
-            gblLstÜbungstext = CStr(lstÜbungstexte.SelectedItems(0).Text)
+            gblLstÜbungstext = lstÜbungstexte.SelectedItems(0).Text
             txtAktuellerTextName.Text = gblLstÜbungstext
             LadeText(gblLstÜbungstext, cmbÜbungstextgruppe.Text)
 

@@ -6,8 +6,8 @@ Public Class Optionen
 
     Private Sub Optionen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both word lists must be loaded before gwF or gwC is called.
-        strWordsStringForm = CStr(LoadLanguageFile(gblLanguage, Me.Name & "-Form"))
-        strWordsStringCode = CStr(LoadLanguageFile(gblLanguage, Me.Name & "-Code"))
+        strWordsStringForm = LoadLanguageFile(gblLanguage, Me.Name & "-Form")
+        strWordsStringCode = LoadLanguageFile(gblLanguage, Me.Name & "-Code")
 
 
         Me.Text = gwF(Me.Name)

@@ -21,8 +21,8 @@ Public Class clAB
 
         ' This ratio is old over new, so dividing by it scales up. Growing from 125 to 250 wide
         ' gives 0.5 and doubles each width.
-        myX = CDbl(meX / Me.Width)
-        myY = CDbl(meY / Me.Height)
+        myX = meX / Me.Width
+        myY = meY / Me.Height
 
         For myI = 0 To Me.Controls.Count - 1
             'Funktioniert nicht mit Tabstrip, listbox,

@@ -11,14 +11,14 @@ Public Class moveForm
     '-------------------------------------------------------------
     Private Sub moveForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both word lists must be loaded before gwF or gwC looks up any label.
-        strWordsStringForm = CStr(Deklarationen.LoadLanguageFile(Deklarationen.gblLanguage, Me.Name & "-Form"))
-        strWordsStringCode = CStr(Deklarationen.LoadLanguageFile(Deklarationen.gblLanguage, Me.Name & "-Code"))
+        strWordsStringForm = Deklarationen.LoadLanguageFile(Deklarationen.gblLanguage, Me.Name & "-Form")
+        strWordsStringCode = Deklarationen.LoadLanguageFile(Deklarationen.gblLanguage, Me.Name & "-Code")
 
-        Me.Text = CStr(gwF(Me.Name))
-        lblVerschieben.Text = CStr(gwF(lblVerschieben.Name))
-        lblNamen.Text = CStr(gwF(lblNamen.Name))
-        cmdCancel.Text = CStr(gwF(cmdCancel.Name))
-        cmdMove.Text = CStr(gwF(cmdMove.Name))
+        Me.Text = gwF(Me.Name)
+        lblVerschieben.Text = gwF(lblVerschieben.Name)
+        lblNamen.Text = gwF(lblNamen.Name)
+        cmdCancel.Text = gwF(cmdCancel.Name)
+        cmdMove.Text = gwF(cmdMove.Name)
 
         txtTextName.Text = Deklarationen.gblmoveText
 
