@@ -15,7 +15,7 @@ Public Class ABPrint
 
 #Region "Allgemein"
     Private Sub ABPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim bmp As Bitmap, intF As Integer, Pf1 As Integer, Pf2 As Integer
+        Dim intF As Integer, Pf1 As Integer, Pf2 As Integer
 
         strWordsStringForm = LoadLanguageFile(gblLanguage, Name & "-Form")
         strWordsStringCode = LoadLanguageFile(gblLanguage, Name & "-Code")
@@ -68,8 +68,7 @@ Public Class ABPrint
             ' A missing file leaves that preview without a background image.
             If System.IO.File.Exists(strF) Then     'wenn die dateien vorhanden sind,
                 ' The bitmap keeps its stream; a copy in memory leaves the file closed.
-                bmp = New Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strF)))  'Bild ins jeweilige Arbeitsblatt funkt.
-                objAb(intF).picVorschau.BackgroundImage = bmp
+                objAb(intF).picVorschau.BackgroundImage = New Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strF)))  'Bild ins jeweilige Arbeitsblatt funkt.
             End If
             Pf2 = Pf2 + 1                           'Hochzähler
         Next intF
@@ -144,7 +143,6 @@ Public Class ABPrint
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Dim intI As Integer
         Dim blnX As Boolean = False
-        Dim ParamPrintDoc As Drawing.Printing.PrintDocument
 
         For intI = 0 To 11                        'Prüfen, ob etwas zum Drucken ausgewählt wurde
             If objAb(intI).chkDruck.Checked Then
@@ -160,17 +158,15 @@ Public Class ABPrint
             If PrintDialog.ShowDialog = DialogResult.OK Then  'Dialog öffnen und ok wählen
                 For intI = 0 To 11
                     If objAb(intI).chkDruck.Checked Then
-                        ParamPrintDoc = PrintDocument
                         ' PrintPage reads PicToPrint, so it must be set before Print is called.
                         PicToPrint = intI 'Suchschlüssel zum drucken übergeben
-                        ParamPrintDoc.PrinterSettings = PrintDialog.PrinterSettings
+                        PrintDocument.PrinterSettings = PrintDialog.PrinterSettings
                         If intI = 0 Then
-                            ParamPrintDoc.DocumentName = gwC("txtDb")
+                            PrintDocument.DocumentName = gwC("txtDb")
                         Else
-                            ParamPrintDoc.DocumentName = gwC("txtAb") & " " & intI
+                            PrintDocument.DocumentName = gwC("txtAb") & " " & intI
                         End If
-                        ParamPrintDoc.Print()
-                        ParamPrintDoc = Nothing
+                        PrintDocument.Print()
                     End If
                 Next intI
             End If

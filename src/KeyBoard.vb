@@ -57,9 +57,7 @@ Public Class KeyBoard
 
         If File.Exists(strPic) Then
             ' The bitmap keeps its stream; a copy in memory leaves the file closed.
-            Dim picTemp As Bitmap = New Bitmap(New MemoryStream(File.ReadAllBytes(strPic)))
-
-            PicTastaturOverlay.BackgroundImage = picTemp
+            PicTastaturOverlay.BackgroundImage = New Bitmap(New MemoryStream(File.ReadAllBytes(strPic)))
         End If
 
 

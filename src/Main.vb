@@ -328,14 +328,12 @@ Public Class Main
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
     Sub LoadBackgroundImage()
 
-        Dim bm As System.Drawing.Bitmap
         Dim strbackimagePfad As String
 
         strbackimagePfad = gblMyApplicationDirectoryPath & gblSla & "Bitmaps" & gblSla & gblSchema & gblSla & "menu.png"
         If System.IO.File.Exists(strbackimagePfad) Then
             ' The bitmap keeps its stream; a copy in memory leaves the file closed.
-            bm = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strbackimagePfad)))
-            Me.BackgroundImage = bm
+            Me.BackgroundImage = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strbackimagePfad)))
 
 
         End If
@@ -903,8 +901,7 @@ Public Class Main
     End Sub
 
     Private Sub ZehnFingerTrainerHilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZehnFingerTrainerHilfeToolStripMenuItem.Click
-        Dim Proc As Process
-        Proc = Process.Start(gblMyApplicationDirectoryPath & gblSla & "Hilfe" & gblSla & "Zehnfingertrainer-Hilfe.pdf")
+        Process.Start(gblMyApplicationDirectoryPath & gblSla & "Hilfe" & gblSla & "Zehnfingertrainer-Hilfe.pdf")
     End Sub
 
     Private Sub InfoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem1.Click

@@ -11,7 +11,6 @@ Public Class OnlineUpdateStart
   Private strWordsStringForm As String
   Private strWordsStringCode As String
   Private Sub Update_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-    Dim versfileNew As String = "version.new.dat"
     ' Load Form Language
     strWordsStringForm = LoadLanguageFile(gblLanguage, Me.Name & "-Form")
     ' Load Languagestring for code

@@ -17,7 +17,6 @@ Public Class Statistik
     ''' Must be set before the form loads, because Load builds both file names from it.
     ''' </summary>
     Public strName As String 'Wird übergeben
-    Private i As Integer = 0
     Private strErgebnisFile = ""
 
     ''' <summary>

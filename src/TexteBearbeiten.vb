@@ -382,7 +382,6 @@ Public Class TexteBearbeiten
         Dim strNewFolder As String = gblTextePfad & gblSla & Replace(txtGewählterTextPfad.Text, strSourceFileMerker, "") & gblSla & txtGewählterText.Text
 
         strNewFolder = RepBackSlash(strNewFolder)
-        strNewFolder = RepBackSlash(strNewFolder)
         If System.IO.Directory.Exists(strNewFolder) Then
             strSourceFile = gblTextePfad & gblSla & txtGewählterTextPfad.Text
             strDestinationFile = gblTextePfad & gblSla & Replace(txtGewählterTextPfad.Text, strSourceFileMerker, "") & _

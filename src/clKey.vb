@@ -27,9 +27,7 @@ Public Class clKey
       Else
 
          ' The bitmap keeps its stream; a copy in memory leaves the file closed.
-         Dim image As New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(PicturePath)))
-
-         PicKey.Image = image
+         PicKey.Image = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(PicturePath)))
       End If
    End Sub
    Sub setValues(ByVal Text As String)

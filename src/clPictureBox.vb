@@ -7,10 +7,9 @@ Public Class clPictureBox
             Exit Sub
         End If
         ' The bitmap keeps its stream; a copy in memory leaves the file closed, also when it is no picture.
-        Dim Image As New Bitmap(New MemoryStream(File.ReadAllBytes(PicturePath)))
         ' Stretch fills the control whatever the picture's size.
         Me.BackgroundImageLayout = ImageLayout.Stretch
-        Me.BackgroundImage = Image
+        Me.BackgroundImage = New Bitmap(New MemoryStream(File.ReadAllBytes(PicturePath)))
     End Sub
 
     Private Sub clPictureBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

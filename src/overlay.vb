@@ -18,16 +18,13 @@ Public Class overlay
     End Sub
 
     Public Sub LoadBackgroundImage()
-        Dim bitBackGround As Bitmap
-
         Dim strImagePath As String
         strImagePath = gblMyApplicationDirectoryPath & gblSla & "Bitmaps" & gblSla & gblSchema & gblSla & "overlay2.jpg"
 
         ' If the theme has no overlay2.jpg, the plain gold background stays.
         If System.IO.File.Exists(strImagePath) Then
             ' The bitmap keeps its stream; a copy in memory leaves the file closed.
-            bitBackGround = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strImagePath)))
-            Me.BackgroundImage = bitBackGround
+            Me.BackgroundImage = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strImagePath)))
         End If
     End Sub
 
