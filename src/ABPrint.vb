@@ -142,15 +142,15 @@ Public Class ABPrint
 
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Dim intI As Integer
-        Dim blnX As Boolean = False
+        Dim blnAusgewählt As Boolean = False
 
         For intI = 0 To 11                        'Prüfen, ob etwas zum Drucken ausgewählt wurde
             If objAb(intI).chkDruck.Checked Then
-                blnX = True
+                blnAusgewählt = True
                 Exit For
             End If
         Next intI
-        If Not blnX Then                        'Wenn nichts ausgewählt wurde, Hinweis ausgeben
+        If Not blnAusgewählt Then                        'Wenn nichts ausgewählt wurde, Hinweis ausgeben
             MsgBox(gwC("txtSelAB"), MsgBoxStyle.Information, gwC("txtABPrint"))
         Else                                    'Wenn ausgewählt wurde
             ' Each checked sheet is printed as its own one-page job with the printer chosen once

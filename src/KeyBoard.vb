@@ -101,7 +101,7 @@ Public Class KeyBoard
 
         Dim intShapeWidth, intShapeHeight, intShape, intKeyNumber As Integer
         Dim strAktZeile As String
-        Dim word As String
+        Dim strOriginalZeile As String
         Dim strPfad As String = gblMyApplicationDirectoryPath & gblSla & "keymap.dat"
         Dim strPfadSwitch As String = gblMyApplicationDirectoryPath & gblSla & "switch.dat"
         'Neues Keyboardobjekt laden
@@ -111,7 +111,7 @@ Public Class KeyBoard
 
         While Not sr.EndOfStream
             strAktZeile = sr.ReadLine
-            word = strAktZeile
+            strOriginalZeile = strAktZeile
             If strAktZeile <> "" Then
                 ' pgBar.Maximum is 100, and a Value above the maximum throws, so key numbers must
                 ' stay below 98.
@@ -156,31 +156,31 @@ Public Class KeyBoard
                     ' previous key, whose section just ended, and provisionally to the new key. A
                     ' section's own Width, Height and Shape therefore reach its key only when the
                     ' next header is read. For key 1 the width is still 0, so no key 0 is touched.
-                    If (word.Substring(0, 1) = "[" And intShapeWidth > 0) Then
+                    If (strOriginalZeile.Substring(0, 1) = "[" And intShapeWidth > 0) Then
                         objKeyArray(intKeyNumber - 1).SetSize(intShapeWidth, intShapeHeight, intShape)
                         objKeyArray(intKeyNumber).SetSize(intShapeWidth, intShapeHeight, intShape)
                     End If
                     If InStr(strAktZeile, "Frame") > 0 Then intFrameSpace = strAktZeile.Substring(InStr(strAktZeile, "="))
                     If InStr(strAktZeile, "Hand") > 0 Then
-                        Dim lstFinger As String = strAktZeile.Substring(InStr(strAktZeile, "="))
-                        If lstFinger = "L" Then
+                        Dim strWert As String = strAktZeile.Substring(InStr(strAktZeile, "="))
+                        If strWert = "L" Then
                             objKeyArray(intKeyNumber).radLeft.Checked = True
-                        ElseIf lstFinger = "R" Then
+                        ElseIf strWert = "R" Then
                             objKeyArray(intKeyNumber).radRight.Checked = True
                         End If
                     End If
                     If InStr(strAktZeile, "Color") > 0 Then
                         'Ermittle welche Farbe ausgewählt ist
-                        Dim lstFinger As String = strAktZeile.Substring(InStr(strAktZeile, "="))
-                        If lstFinger = "Blue" Then
+                        Dim strWert As String = strAktZeile.Substring(InStr(strAktZeile, "="))
+                        If strWert = "Blue" Then
                             objKeyArray(intKeyNumber).radBlue.Checked = True
-                        ElseIf lstFinger = "Gray" Then
+                        ElseIf strWert = "Gray" Then
                             objKeyArray(intKeyNumber).radGray.Checked = True
-                        ElseIf lstFinger = "Green" Then
+                        ElseIf strWert = "Green" Then
                             objKeyArray(intKeyNumber).radGreen.Checked = True
-                        ElseIf lstFinger = "Yellow" Then
+                        ElseIf strWert = "Yellow" Then
                             objKeyArray(intKeyNumber).radYel.Checked = True
-                        ElseIf lstFinger = "Pink" Then
+                        ElseIf strWert = "Pink" Then
                             objKeyArray(intKeyNumber).radPink.Checked = True
                         End If
                     End If
@@ -260,7 +260,7 @@ Public Class KeyBoard
 
         'Bild nur laden wenn Mathe
         If gblModus <> "TTR" Then
-            objHand.picHandFächeRechts.Visible = True
+            objHand.picHandFlächeRechts.Visible = True
             objHand.picHandFlächeLinks.Visible = True
             objHand.loadHandimage()
         End If
@@ -463,18 +463,18 @@ Public Class KeyBoard
             ' Dividing by old/new scales by new/old. From 800 to 1600 px the ratio is 0.5, and a
             ' 50 px key becomes 100 px.
             Dim dblResoX As Double = meX / Me.Width
-            Dim dblRestoY As Double = meY / Me.Height
+            Dim dblResoY As Double = meY / Me.Height
             Dim intKeyNumber As Integer
 
             'Zunachst Die Faktor für xund y ermitteln
-            objShape.Width = objShape.Width / dblRestoY
-            objShape.Height = objShape.Height / dblRestoY
+            objShape.Width = objShape.Width / dblResoY
+            objShape.Height = objShape.Height / dblResoY
 
             'Mittelpunkt ermitteln
             intX = ((Me.Width - objShape.Width) / 2)
 
-            objShape.Left = objShape.Left / dblRestoY + intX
-            objShape.Top = objShape.Top / dblRestoY
+            objShape.Left = objShape.Left / dblResoY + intX
+            objShape.Top = objShape.Top / dblResoY
 
             PicTastaturOverlay.Left = objShape.Left
             PicTastaturOverlay.Top = objShape.Top
@@ -487,57 +487,57 @@ Public Class KeyBoard
             For intKeyNumber = 1 To gblKeyCount
                 ' Keys use the Y ratio for both axes to keep their shape, and intX centres the
                 ' keyboard horizontally.
-                objKeyArray(intKeyNumber).Width = objKeyArray(intKeyNumber).Width / dblRestoY
-                objKeyArray(intKeyNumber).Height = objKeyArray(intKeyNumber).Height / dblRestoY
-                objKeyArray(intKeyNumber).Left = (objKeyArray(intKeyNumber).Left / dblRestoY) + intX
-                objKeyArray(intKeyNumber).Top = objKeyArray(intKeyNumber).Top / dblRestoY
+                objKeyArray(intKeyNumber).Width = objKeyArray(intKeyNumber).Width / dblResoY
+                objKeyArray(intKeyNumber).Height = objKeyArray(intKeyNumber).Height / dblResoY
+                objKeyArray(intKeyNumber).Left = (objKeyArray(intKeyNumber).Left / dblResoY) + intX
+                objKeyArray(intKeyNumber).Top = objKeyArray(intKeyNumber).Top / dblResoY
                 objKeyArray(intKeyNumber).SetSize(objKeyArray(intKeyNumber).Width, objKeyArray(intKeyNumber).Height, gblShapeWidth)
 
             Next
 
             'Sonstige Formelemente anpassen
             picClose.Width = picClose.Width / dblResoX
-            picClose.Height = picClose.Height / dblRestoY
+            picClose.Height = picClose.Height / dblResoY
             picClose.Left = Me.Width - 35 / dblResoX
-            picClose.Top = 8 / dblRestoY
+            picClose.Top = 8 / dblResoY
 
-            picMini.Height = picMini.Height / dblRestoY
+            picMini.Height = picMini.Height / dblResoY
             picMini.Width = picMini.Width / dblResoX
             picMini.Left = Me.Width - 65 / dblResoX
-            picMini.Top = 8 / dblRestoY
+            picMini.Top = 8 / dblResoY
 
             'Label countdown
             intFontSize = CInt(lblCountdown.Font.Size)
-            intFontSize = intFontSize / dblRestoY
+            intFontSize = intFontSize / dblResoY
 
             lblCountdown.Font = New Font("Microsoft Sans Serif", intFontSize, FontStyle.Regular)
-            lblCountdown.Height = lblCountdown.Height / dblRestoY
+            lblCountdown.Height = lblCountdown.Height / dblResoY
             lblCountdown.Width = lblCountdown.Width / dblResoX
             lblCountdown.Left = lblCountdown.Left / dblResoX
-            lblCountdown.Top = lblCountdown.Top / dblRestoY
+            lblCountdown.Top = lblCountdown.Top / dblResoY
 
 
             'Zurücksetzen-Button
-            cmdBack.Height = cmdBack.Height / dblRestoY
+            cmdBack.Height = cmdBack.Height / dblResoY
             cmdBack.Width = cmdBack.Width / dblResoX
             cmdBack.Left = cmdBack.Left / dblResoX
-            cmdBack.Top = cmdBack.Top / dblRestoY
+            cmdBack.Top = cmdBack.Top / dblResoY
 
             'Neustart-Button
-            cmdRestart.Height = cmdRestart.Height / dblRestoY
+            cmdRestart.Height = cmdRestart.Height / dblResoY
             cmdRestart.Width = cmdRestart.Width / dblResoX
             cmdRestart.Left = cmdRestart.Left / dblResoX
-            cmdRestart.Top = cmdRestart.Top / dblRestoY
+            cmdRestart.Top = cmdRestart.Top / dblResoY
 
-            picLogo.Height = picLogo.Height / dblRestoY
+            picLogo.Height = picLogo.Height / dblResoY
             picLogo.Width = picLogo.Width / dblResoX
             picLogo.Left = picLogo.Left / dblResoX
-            picLogo.Top = picLogo.Top / dblRestoY
+            picLogo.Top = picLogo.Top / dblResoY
 
             'Felder links abgleichen 
             objTextLine.Left = 5
-            objTextLine.Height = objTextLine.Height / dblRestoY
-            objTextLine.Top = objTextLine.Top / dblRestoY
+            objTextLine.Height = objTextLine.Height / dblResoY
+            objTextLine.Top = objTextLine.Top / dblResoY
             objTextLine.Width = Me.Width - 10
 
             'Forms innerhalb objTextLine anpassen
@@ -545,43 +545,43 @@ Public Class KeyBoard
 
             'Titelzeile
             txtTitel.Left = txtTitel.Left / dblResoX
-            txtTitel.Top = txtTitel.Top / dblRestoY
+            txtTitel.Top = txtTitel.Top / dblResoY
             txtTitel.Width = txtTitel.Width / dblResoX
-            intFontSize = txtTitel.Font.Size / dblRestoY
+            intFontSize = txtTitel.Font.Size / dblResoY
             txtTitel.Font = New Font("Microsoft Sans Serif", intFontSize, FontStyle.Bold)
 
             'Namen auf der Trainer-Titelzeile einsetzen
             txtMeinName.Left = txtMeinName.Left / dblResoX
-            txtMeinName.Top = txtMeinName.Top / dblRestoY
+            txtMeinName.Top = txtMeinName.Top / dblResoY
             txtMeinName.Width = txtMeinName.Width / dblResoX
 
             'Font anpassen
-            intFontSize = txtMeinName.Font.Size / dblRestoY
+            intFontSize = txtMeinName.Font.Size / dblResoY
             txtMeinName.Font = New Font("Comic Sans MS", intFontSize, FontStyle.Bold)
 
             'Die Hand auf die richtigen Maße bringen
-            objHand.Height = objHand.Height / dblRestoY
+            objHand.Height = objHand.Height / dblResoY
             objHand.Width = objHand.Width / dblResoX
             objHand.Left = objHand.Left / dblResoX
-            objHand.Top = objHand.Top / dblRestoY
+            objHand.Top = objHand.Top / dblResoY
             objHand.resizeForm()
 
             'Die Größe der Auswerteobjekte anpassen
-            objFehler.Height = objFehler.Height / dblRestoY
+            objFehler.Height = objFehler.Height / dblResoY
             objFehler.Width = objFehler.Width / dblResoX
             objFehler.Left = objFehler.Left / dblResoX
-            objFehler.Top = objFehler.Top / dblRestoY
+            objFehler.Top = objFehler.Top / dblResoY
 
-            objScore.Height = objScore.Height / dblRestoY
+            objScore.Height = objScore.Height / dblResoY
             objScore.Width = objScore.Width / dblResoX
             objScore.Left = objScore.Left / dblResoX
-            objScore.Top = objScore.Top / dblRestoY
+            objScore.Top = objScore.Top / dblResoY
             objScore.resizeForm()
 
-            objAnschläge.Height = objAnschläge.Height / dblRestoY
+            objAnschläge.Height = objAnschläge.Height / dblResoY
             objAnschläge.Width = objAnschläge.Width / dblResoX
             objAnschläge.Left = objAnschläge.Left / dblResoX
-            objAnschläge.Top = objAnschläge.Top / dblRestoY
+            objAnschläge.Top = objAnschläge.Top / dblResoY
             objAnschläge.resizeForm()
 
             'Namen neben den Minimieren-Button setzen
@@ -589,10 +589,10 @@ Public Class KeyBoard
 
             'Einfassung des Frames
             For intLoop As Integer = 1 To 9
-                objLine(intLoop).Height = objLine(intLoop).Height / dblRestoY
-                objLine(intLoop).Width = (objLine(intLoop).Width / dblRestoY)
-                objLine(intLoop).Left = (objLine(intLoop).Left / dblRestoY) + intX
-                objLine(intLoop).Top = (objLine(intLoop).Top / dblRestoY)
+                objLine(intLoop).Height = objLine(intLoop).Height / dblResoY
+                objLine(intLoop).Width = (objLine(intLoop).Width / dblResoY)
+                objLine(intLoop).Left = (objLine(intLoop).Left / dblResoY) + intX
+                objLine(intLoop).Top = (objLine(intLoop).Top / dblResoY)
 
             Next
             ' The baseline moves on after each step, so scaling is incremental and integer
@@ -638,7 +638,7 @@ Public Class KeyBoard
         timAusblenden.Enabled = True
     End Sub
     'Minimiert den Trainer
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMini.Click
+    Private Sub picMini_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picMini.Click
         ' When the window is restored, ResizeKeyboard enables timEinblenden again, which fades the
         ' form back in.
         Me.Opacity = 0
@@ -780,7 +780,7 @@ Public Class KeyBoard
             Else
 
                 ' The colour code plus the hand letter, for example "BLU" + "L", must match the
-                ' codes the finger buttons map to at 1021 to 1030. If no colour is checked,
+                ' codes the finger buttons map to below. If no colour is checked,
                 ' strGegeben stays "" or just "R"/"L" and never matches.
                 If objKeyArray(gblCurKey).radBlue.Checked = True Then strGegeben = "BLU"
                 If objKeyArray(gblCurKey).radGray.Checked = True Then strGegeben = "GRA"
@@ -839,7 +839,7 @@ Public Class KeyBoard
                 objTextLine.txtLeft.Text = ""
                 objFehler.txtText.Text = "0"
 
-                objHand.picHandFächeRechts.Visible = False
+                objHand.picHandFlächeRechts.Visible = False
                 objHand.picHandFlächeLinks.Visible = False
                 ' Setting a default form instance to Nothing makes the next access create a new
                 ' form, so the dialog opens in its initial state.
@@ -889,7 +889,7 @@ Public Class KeyBoard
             objTextLine.txtMid.Text = ""
             objHand.picHand.BringToFront()
 
-            objHand.picHandFächeRechts.Visible = False
+            objHand.picHandFlächeRechts.Visible = False
             objHand.picHandFlächeLinks.Visible = False
             gblResultText = txtEingabe.Rtf
             'Beendet Frame und zeigt die Textobjekte an
@@ -1026,7 +1026,7 @@ Public Class KeyBoard
 
         'Neuen Text anzeigen 
         If gblModus = "TTR" Then objHand.picHand.BringToFront()
-        objHand.picHandFächeRechts.Visible = False
+        objHand.picHandFlächeRechts.Visible = False
         objHand.picHandFlächeLinks.Visible = False
         gblResultText = txtEingabe.Rtf
 

@@ -30,7 +30,7 @@ Partial Class KeymapEditor
         Me.txtSprung = New System.Windows.Forms.TextBox()
         Me.cmdRight = New System.Windows.Forms.Button()
         Me.cmdLeft = New System.Windows.Forms.Button()
-        Me.cdmDown = New System.Windows.Forms.Button()
+        Me.cmdDown = New System.Windows.Forms.Button()
         Me.cmdUp = New System.Windows.Forms.Button()
         Me.cmdEND = New System.Windows.Forms.Button()
         Me.txtFrameSpace = New System.Windows.Forms.TextBox()
@@ -109,16 +109,16 @@ Partial Class KeymapEditor
         Me.cmdLeft.Text = "3"
         Me.cmdLeft.UseVisualStyleBackColor = True
         '
-        'cdmDown
+        'cmdDown
         '
-        Me.cdmDown.Font = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
-        Me.cdmDown.Location = New System.Drawing.Point(367, 491)
-        Me.cdmDown.Name = "cdmDown"
-        Me.cdmDown.Size = New System.Drawing.Size(22, 22)
-        Me.cdmDown.TabIndex = 19
-        Me.cdmDown.Text = "6"
-        Me.cdmDown.TextAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.cdmDown.UseVisualStyleBackColor = True
+        Me.cmdDown.Font = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
+        Me.cmdDown.Location = New System.Drawing.Point(367, 491)
+        Me.cmdDown.Name = "cmdDown"
+        Me.cmdDown.Size = New System.Drawing.Size(22, 22)
+        Me.cmdDown.TabIndex = 19
+        Me.cmdDown.Text = "6"
+        Me.cmdDown.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.cmdDown.UseVisualStyleBackColor = True
         '
         'cmdUp
         '
@@ -208,7 +208,7 @@ Partial Class KeymapEditor
         Me.Controls.Add(Me.txtSprung)
         Me.Controls.Add(Me.cmdRight)
         Me.Controls.Add(Me.cmdLeft)
-        Me.Controls.Add(Me.cdmDown)
+        Me.Controls.Add(Me.cmdDown)
         Me.Controls.Add(Me.cmdUp)
         Me.Controls.Add(Me.chkInfoEin)
         Me.Controls.Add(Me.cmdLaden)
@@ -228,7 +228,7 @@ Partial Class KeymapEditor
     Friend WithEvents txtSprung As System.Windows.Forms.TextBox
     Friend WithEvents cmdRight As System.Windows.Forms.Button
     Friend WithEvents cmdLeft As System.Windows.Forms.Button
-    Friend WithEvents cdmDown As System.Windows.Forms.Button
+    Friend WithEvents cmdDown As System.Windows.Forms.Button
     Friend WithEvents cmdUp As System.Windows.Forms.Button
     Friend WithEvents cmdEND As System.Windows.Forms.Button
     Friend WithEvents txtFrameSpace As System.Windows.Forms.TextBox

@@ -93,7 +93,7 @@ Public Class KeymapEditor
 
     Private Sub cmdLaden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLaden.Click
         Dim SchlüsselNummer, Height, Width, Shape As Integer
-        Dim strPfad As String, selBild As String
+        Dim strPfad As String, strWert As String
         Dim i As Integer
         ' Pictures are loaded from Bitmaps\Tiere\<Pic>.png.
         gblSchema = "Tiere"
@@ -106,7 +106,7 @@ Public Class KeymapEditor
         Using File As StreamReader = New StreamReader(strPfad)
         While File.EndOfStream = False
             Dim line As String = File.ReadLine()
-            Dim temp As String = line
+            Dim originalLine As String = line
             If line <> "" Then
 
                 If line.Substring(0, 1) = "[" Then
@@ -152,30 +152,30 @@ Public Class KeymapEditor
 
                     End If
                     If InStr(line, "Hand") > 0 Then
-                        selBild = (line.Substring(InStr(line, "=")))
-                        If selBild = "L" Then
+                        strWert = (line.Substring(InStr(line, "=")))
+                        If strWert = "L" Then
                             objKeyArray(SchlüsselNummer).radLeft.Checked = True
-                        ElseIf selBild = "R" Then
+                        ElseIf strWert = "R" Then
                             objKeyArray(SchlüsselNummer).radRight.Checked = True
                         Else
                             objKeyArray(SchlüsselNummer).radLeft.Checked = True
 
                         End If
-                    ElseIf temp.Substring(0, 1) = "[" Then
+                    ElseIf originalLine.Substring(0, 1) = "[" Then
                         objKeyArray(SchlüsselNummer).radLeft.Checked = True
                     End If
                     If InStr(line, "Color") > 0 Then
-                        selBild = (line.Substring(InStr(line, "=")))
-                        If selBild = "Blue" Then
+                        strWert = (line.Substring(InStr(line, "=")))
+                        If strWert = "Blue" Then
                             objKeyArray(SchlüsselNummer).radBlue.Checked = True
 
-                        ElseIf selBild = "Gray" Then
+                        ElseIf strWert = "Gray" Then
                             objKeyArray(SchlüsselNummer).radGray.Checked = True
-                        ElseIf selBild = "Green" Then
+                        ElseIf strWert = "Green" Then
                             objKeyArray(SchlüsselNummer).radGreen.Checked = True
-                        ElseIf selBild = "Yellow" Then
+                        ElseIf strWert = "Yellow" Then
                             objKeyArray(SchlüsselNummer).radYel.Checked = True
-                        ElseIf selBild = "Pink" Then
+                        ElseIf strWert = "Pink" Then
                             objKeyArray(SchlüsselNummer).radPink.Checked = True
                         Else
 
@@ -186,7 +186,7 @@ Public Class KeymapEditor
                     End If
 
                     'Erste Schlüssel ist "Standard". ergo bei Groesse Änderung werden alle angepasst.
-                    If (temp.Substring(0, 1) = "[" And Width > 0) Then
+                    If (originalLine.Substring(0, 1) = "[" And Width > 0) Then
                         objKeyArray(SchlüsselNummer - 1).SetSize(Width, Height, gblShapeWidth)
                         objKeyArray(SchlüsselNummer).SetSize(Width, Height, Shape)
                     End If
@@ -256,7 +256,7 @@ Public Class KeymapEditor
 
     End Sub
 
-    Private Sub cdmDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cdmDown.Click
+    Private Sub cmdDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDown.Click
         moveAllKeys(0, CType(Val(txtSprung.Text), Integer))
     End Sub
 

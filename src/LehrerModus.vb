@@ -106,23 +106,23 @@ Public Class LehrerModus
     End Sub
     Sub LadeText()
         'Läd einen Übungstext in die Textbox des Lehrerformulars
-        Dim entirestr As String = ""
+        Dim strTextPfad As String = ""
         ' The Fix path is checked second, so it wins when both folders hold a text with this name.
-        If IO.File.Exists(gblTextePfad & cmbÜbungstextgruppe.Text & gblSla & gblLstÜbungstext & ".txt") = True Then entirestr = gblTextePfad & cmbÜbungstextgruppe.Text & gblSla & gblLstÜbungstext & ".txt"
-        If IO.File.Exists(gblTextePfadFix & cmbÜbungstextgruppe.Text & gblSla & gblLstÜbungstext & ".txt") = True Then entirestr = gblTextePfadFix & cmbÜbungstextgruppe.Text & gblSla & gblLstÜbungstext & ".txt"
-        If entirestr = "" Then
-            If IO.File.Exists(gblTextePfad & gblLstÜbungstext & ".txt") = True Then entirestr = gblTextePfad & gblLstÜbungstext & ".txt"
+        If IO.File.Exists(gblTextePfad & cmbÜbungstextgruppe.Text & gblSla & gblLstÜbungstext & ".txt") = True Then strTextPfad = gblTextePfad & cmbÜbungstextgruppe.Text & gblSla & gblLstÜbungstext & ".txt"
+        If IO.File.Exists(gblTextePfadFix & cmbÜbungstextgruppe.Text & gblSla & gblLstÜbungstext & ".txt") = True Then strTextPfad = gblTextePfadFix & cmbÜbungstextgruppe.Text & gblSla & gblLstÜbungstext & ".txt"
+        If strTextPfad = "" Then
+            If IO.File.Exists(gblTextePfad & gblLstÜbungstext & ".txt") = True Then strTextPfad = gblTextePfad & gblLstÜbungstext & ".txt"
             ' Nothing found leaves the text box showing the previous text.
-            If entirestr = "" Then Exit Sub
+            If strTextPfad = "" Then Exit Sub
         End If
 
-        If IO.File.Exists(entirestr) = True Then
+        If IO.File.Exists(strTextPfad) = True Then
             'Instr prüft ob der Übungstext schon in einer Übungstextgruppe gespeichert wurde. Wenn ja, läd er die Gruppe, wenn nein, lädt er "". 
-            If InStr(Replace(entirestr, gblTextePfad, ""), gblSla) = 0 Then gblÜbungstextgruppe = "" Else gblÜbungstextgruppe = cmbÜbungstextgruppe.Text
-            gblLstÜbungstextPfad = entirestr
+            If InStr(Replace(strTextPfad, gblTextePfad, ""), gblSla) = 0 Then gblÜbungstextgruppe = "" Else gblÜbungstextgruppe = cmbÜbungstextgruppe.Text
+            gblLstÜbungstextPfad = strTextPfad
             ' Encoding.Default is the system ANSI code page, so text files must be saved in that
             ' encoding.
-            Dim objReader As New StreamReader(entirestr, System.Text.Encoding.Default)
+            Dim objReader As New StreamReader(strTextPfad, System.Text.Encoding.Default)
             txtÜbungstext.Text = objReader.ReadToEnd()
             objReader.Close()
         End If
@@ -133,12 +133,12 @@ Public Class LehrerModus
         Dim aktauswahl = cmbÜbungstextgruppe.Text
         cmbÜbungstextgruppe.Items.Clear()
         Try
-            Dim dieString As System.IO.DirectoryInfo
-            Dim diString As System.IO.DirectoryInfo
-            diString = New IO.DirectoryInfo(gblTextePfadFix)
-            Dim aryFiString As IO.DirectoryInfo() = diString.GetDirectories("*")
-            For Each dieString In aryFiString
-                cmbÜbungstextgruppe.Items.Add(dieString.Name)
+            Dim diGruppe As System.IO.DirectoryInfo
+            Dim diOrdner As System.IO.DirectoryInfo
+            diOrdner = New IO.DirectoryInfo(gblTextePfadFix)
+            Dim aryGruppen As IO.DirectoryInfo() = diOrdner.GetDirectories("*")
+            For Each diGruppe In aryGruppen
+                cmbÜbungstextgruppe.Items.Add(diGruppe.Name)
                 ' Set inside the loop so the stored group can be selected once its name has been
                 ' added.
                 cmbÜbungstextgruppe.Text = gblÜbungstextgruppe
@@ -147,14 +147,14 @@ Public Class LehrerModus
             Console.WriteLine("The process failed: {0}", ex.ToString())
         End Try
         Try
-            Dim dieString As System.IO.DirectoryInfo
-            Dim diString As System.IO.DirectoryInfo
-            diString = New IO.DirectoryInfo(gblTextePfad)
+            Dim diGruppe As System.IO.DirectoryInfo
+            Dim diOrdner As System.IO.DirectoryInfo
+            diOrdner = New IO.DirectoryInfo(gblTextePfad)
 
-            Dim aryFiString As IO.DirectoryInfo() = diString.GetDirectories("*")
+            Dim aryGruppen As IO.DirectoryInfo() = diOrdner.GetDirectories("*")
 
-            For Each dieString In aryFiString
-                cmbÜbungstextgruppe.Items.Add(dieString.Name)
+            For Each diGruppe In aryGruppen
+                cmbÜbungstextgruppe.Items.Add(diGruppe.Name)
 
                 cmbÜbungstextgruppe.Text = gblÜbungstextgruppe
             Next
@@ -187,13 +187,13 @@ Public Class LehrerModus
                 ' ladeImageList.
                 If strUebungsOrdner = gblTextePfad Then lstÜbungstexte.Items.Add(tRight(fi.Name, 4), 1) Else lstÜbungstexte.Items.Add(tRight(fi.Name, 4), 0)
             Next
-            Dim dieString As System.IO.DirectoryInfo
-            dieString = New IO.DirectoryInfo(gblTextePfad)
+            Dim diOrdner As System.IO.DirectoryInfo
+            diOrdner = New IO.DirectoryInfo(gblTextePfad)
 
             ' Texts in the root of gblTextePfad belong to no group and are listed under every
             ' group.
-            Dim aryFiString As IO.FileInfo() = dieString.GetFiles("*.txt")
-            For Each fi In aryFiString
+            Dim aryFiOrdner As IO.FileInfo() = diOrdner.GetFiles("*.txt")
+            For Each fi In aryFiOrdner
                 lstÜbungstexte.Items.Add(tRight(fi.Name, 4), 1)
             Next
         Catch ex As Exception
@@ -221,7 +221,7 @@ Public Class LehrerModus
         Call LadeText()
     End Sub
 
-    Private Sub cmdZuruück_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdZuruck.Click
+    Private Sub cmdZuruck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdZuruck.Click
         If StopSLMode() = True Then Exit Sub
         Close()
     End Sub

@@ -975,7 +975,7 @@ Public Class Main
         Statistik.ShowDialog()
     End Sub
     '++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
-    Private Sub txtMeinName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lxtMeinName.TextChanged
+    Private Sub lxtMeinName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lxtMeinName.TextChanged
         Dim i As Integer
         ' Each character is coloured by GetColor. Mid is one-based and Select zero-based, hence i
         ' - 1. "Gray" is shown in red.

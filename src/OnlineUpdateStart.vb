@@ -3,14 +3,14 @@ Imports System.Net
 Public Class OnlineUpdateStart
   Private intProg As Integer
   Private x As Integer
-  Dim gblAbort As Boolean = False
+  Dim bolAbort As Boolean = False
   Dim bolStopProg As Boolean = False
   '-------------------------------------------------------------------------------------------------
 
   ' Declare Variable
   Private strWordsStringForm As String
   Private strWordsStringCode As String
-  Private Sub Update_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub OnlineUpdateStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' Load Form Language
     strWordsStringForm = LoadLanguageFile(gblLanguage, Me.Name & "-Form")
     ' Load Languagestring for code
@@ -40,7 +40,7 @@ Public Class OnlineUpdateStart
         x = 0
       End If
     End If
-    If gblAbort = True Then Me.Close()
+    If bolAbort = True Then Me.Close()
   End Sub
   Public Function DownloadItem(ByVal sURL As String, ByVal strFile As String, ByVal strFolder As String) As Boolean
 
@@ -142,7 +142,7 @@ Public Class OnlineUpdateStart
       bolStopProg = True
       MsgBox(gwC("txtProgramAtkuell"), MsgBoxStyle.Information, gwC("txtUpdate"))
     End If
-    gblAbort = True
+    bolAbort = True
   End Sub
   Private Sub BackgroundWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker.DoWork
     StartUpdate()

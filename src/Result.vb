@@ -88,11 +88,11 @@ Public Class Result
 
         ' One file per exercise text. It holds each user's best under the user name and
         ' gblLstÜbung, and the overall record under gblLstÜbung with the keys User and Score.
-        Dim strSettingsTest_FileName As String = gblHighscorePfad + gblÜbungstextgruppe + "." + gblLstÜbungstext + ".Highscore"
+        Dim strHighscoreFileName As String = gblHighscorePfad + gblÜbungstextgruppe + "." + gblLstÜbungstext + ".Highscore"
 
         'Hat der User in dieser Übung (nicht nur eine Zeile, sondern Sätze, Textübung)
         'schon Punkte erzielt? Was hat er erzielt?
-        txtMeineHighscore.Text = ReadSettings(strSettingsTest_FileName, Main.lxtMeinName.Text, gblLstÜbung, "---")
+        txtMeineHighscore.Text = ReadSettings(strHighscoreFileName, Main.lxtMeinName.Text, gblLstÜbung, "---")
 
         ' Val("---") is 0, so any positive score beats a missing entry. "---" marks a user with no
         ' earlier result: the score is saved, but the record banner and blinking are reserved for
@@ -105,14 +105,14 @@ Public Class Result
 
             End If
             txtMeineHighscore.Text = txtPunkte.Text
-            WriteSettings(strSettingsTest_FileName, Main.lxtMeinName.Text, gblLstÜbung, txtPunkte.Text)
+            WriteSettings(strHighscoreFileName, Main.lxtMeinName.Text, gblLstÜbung, txtPunkte.Text)
         End If
 
         'Hat bisher irgendein User in dieser Übung schon Punkte erzielt? Was ist der highscore?
-        txtVon.Text = ReadSettings(strSettingsTest_FileName, gblLstÜbung, "User", "---")
+        txtVon.Text = ReadSettings(strHighscoreFileName, gblLstÜbung, "User", "---")
         ' The overall record is read only after the personal best may have been written, but it
         ' lives under separate keys, so that write does not change it.
-        txtHighscore.Text = ReadSettings(strSettingsTest_FileName, gblLstÜbung, "Score", "---")
+        txtHighscore.Text = ReadSettings(strHighscoreFileName, gblLstÜbung, "Score", "---")
 
         ' War der Wert im Programm höher als in der Datei und ist der bisherige Highscore kleiner,
         ' dann der neue Highscore.
@@ -122,8 +122,8 @@ Public Class Result
                 timHighscoreBlink.Enabled = True
             End If
             ' Wert in der Datei aktualisieren
-            WriteSettings(strSettingsTest_FileName, gblLstÜbung, "User", Main.lxtMeinName.Text)
-            WriteSettings(strSettingsTest_FileName, gblLstÜbung, "Score", txtPunkte.Text)
+            WriteSettings(strHighscoreFileName, gblLstÜbung, "User", Main.lxtMeinName.Text)
+            WriteSettings(strHighscoreFileName, gblLstÜbung, "Score", txtPunkte.Text)
             ' Wert im Formular aktualisieren
             txtHighscore.Text = txtPunkte.Text
             txtVon.Text = Main.lxtMeinName.Text

@@ -8,7 +8,7 @@ Public Class SaveAsForm
     Dim strWordsStringForm As String
     Dim strWordsStringCode As String
 
-    Private Sub moveForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SaveAsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' Both word strings must load before gwF or gwC is called.

@@ -726,30 +726,31 @@ Public Class TexteBearbeiten
         ' LineLimit keeps partial last lines off the page, so iChars counts only characters that
         ' are fully printed and the next page repeats nothing.
         Dim format As New StringFormat(StringFormatFlags.LineLimit)
-        ' c is the 0-based count of characters already printed and lives across PrintPage calls,
-        ' so Mid(..., c + 1) starts each page where the last one stopped. For example, with 5000
-        ' characters and 3200 fitting on page one, page two starts at character 3201.
-        e.Graphics.MeasureString(Mid(txtÜbungstext.Text, c + 1), printFont, _
+        ' intCurrentChar is the 0-based count of characters already printed and lives across
+        ' PrintPage calls, so Mid(..., intCurrentChar + 1) starts each page where the last one
+        ' stopped. For example, with 5000 characters and 3200 fitting on page one, page two starts
+        ' at character 3201.
+        e.Graphics.MeasureString(Mid(txtÜbungstext.Text, intCurrentChar + 1), printFont, _
                      New SizeF(intPrintAreaX, intPrintAreaY), _
                      format, iChars, iLines)
 
         ' Draw the text into the print area. 
-        e.Graphics.DrawString(Mid(txtÜbungstext.Text, c + 1), printFont, _
+        e.Graphics.DrawString(Mid(txtÜbungstext.Text, intCurrentChar + 1), printFont, _
                 Brushes.Black, rectPrintingArea, format)
 
         ' Verify the number of characters drawn 
         ' onto the page is not zero. If it is zero 
         ' then this means that there isn't any more 
         ' text to draw. 
-        c = c + iChars
+        intCurrentChar = intCurrentChar + iChars
         ' A page continues only if something fit and text remains. In the example, page two fits
-        ' 1800 characters, so c = 5000 is no longer below 5000. Printing then stops and c returns
-        ' to 0 for the next print job.
-        If iChars > 0 And c < Len(txtÜbungstext.Text) Then
+        ' 1800 characters, so intCurrentChar = 5000 is no longer below 5000. Printing then stops and
+        ' intCurrentChar returns to 0 for the next print job.
+        If iChars > 0 And intCurrentChar < Len(txtÜbungstext.Text) Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
-            c = 0
+            intCurrentChar = 0
         End If
 
     End Sub
@@ -786,7 +787,7 @@ Public Class TexteBearbeiten
     ''' Print position shared between the PrintPage events of one job. Only PrintDocument_PrintPage
     ''' moves it.
     ''' </summary>
-    Dim c As Integer
+    Dim intCurrentChar As Integer
 
     Private Sub timEinblenden_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timEinblenden.Tick
         ' Switched off first so the fade runs only once. The form starts with Opacity 0.

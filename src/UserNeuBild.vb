@@ -13,8 +13,8 @@ Partial Public Class UserNeuBild
     Dim strWordsStringCode As String
 #End Region
 
-#Region "UserNeu_Load"
-    Private Sub UserNeu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+#Region "UserNeuBild_Load"
+    Private Sub UserNeuBild_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Begriffe aus der Ini-Datei laden
         'Laden des Strings mit den Begriffen für das Formular

@@ -31,7 +31,7 @@ Partial Class UserVerwaltung
         Me.cmdDelUser = New System.Windows.Forms.Button
         Me.grpUser = New System.Windows.Forms.GroupBox
         Me.cmdBildandern = New System.Windows.Forms.Button
-        Me.cdmDelUserHigh = New System.Windows.Forms.Button
+        Me.cmdDelUserHigh = New System.Windows.Forms.Button
         Me.grpAllUser = New System.Windows.Forms.GroupBox
         Me.cmdDelAllStat = New System.Windows.Forms.Button
         Me.cmdDelAllHigh = New System.Windows.Forms.Button
@@ -91,7 +91,7 @@ Partial Class UserVerwaltung
         'grpUser
         '
         Me.grpUser.Controls.Add(Me.cmdBildandern)
-        Me.grpUser.Controls.Add(Me.cdmDelUserHigh)
+        Me.grpUser.Controls.Add(Me.cmdDelUserHigh)
         Me.grpUser.Controls.Add(Me.cmdNewUser)
         Me.grpUser.Controls.Add(Me.cmdDelUser)
         Me.grpUser.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -113,15 +113,15 @@ Partial Class UserVerwaltung
         Me.cmdBildandern.Text = "Bild ändern"
         Me.cmdBildandern.UseVisualStyleBackColor = True
         '
-        'cdmDelUserHigh
+        'cmdDelUserHigh
         '
-        Me.cdmDelUserHigh.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cdmDelUserHigh.Location = New System.Drawing.Point(6, 139)
-        Me.cdmDelUserHigh.Name = "cdmDelUserHigh"
-        Me.cdmDelUserHigh.Size = New System.Drawing.Size(219, 35)
-        Me.cdmDelUserHigh.TabIndex = 4
-        Me.cdmDelUserHigh.Text = "Ergebnisse löschen"
-        Me.cdmDelUserHigh.UseVisualStyleBackColor = True
+        Me.cmdDelUserHigh.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdDelUserHigh.Location = New System.Drawing.Point(6, 139)
+        Me.cmdDelUserHigh.Name = "cmdDelUserHigh"
+        Me.cmdDelUserHigh.Size = New System.Drawing.Size(219, 35)
+        Me.cmdDelUserHigh.TabIndex = 4
+        Me.cmdDelUserHigh.Text = "Ergebnisse löschen"
+        Me.cmdDelUserHigh.UseVisualStyleBackColor = True
         '
         'grpAllUser
         '
@@ -211,6 +211,6 @@ Partial Class UserVerwaltung
     Public WithEvents ImageList As System.Windows.Forms.ImageList
     Friend WithEvents cmdEnd As System.Windows.Forms.Button
     Friend WithEvents cmdBildandern As System.Windows.Forms.Button
-    Friend WithEvents cdmDelUserHigh As System.Windows.Forms.Button
+    Friend WithEvents cmdDelUserHigh As System.Windows.Forms.Button
     Friend WithEvents cmdDelAllStat As System.Windows.Forms.Button
 End Class

@@ -25,7 +25,7 @@ Public Class UserVerwaltung
         cmdBildandern.Text = gwF("txtBildAndern")
         cmdDelUser.Text = gwF("txtLoschen")
         cmdDelAllUser.Text = gwF("txtAlleLoschen")
-        cdmDelUserHigh.Text = gwF("txtErgebnisseLoschen")
+        cmdDelUserHigh.Text = gwF("txtErgebnisseLoschen")
         cmdDelAllStat.Text = gwF("txtAlleErgebnisseLoschen")
         grpAllUser.Text = gwF("txtAlleBenutzer")
         cmdDelAllHigh.Text = gwF("txtAlleHighscoresLoschen")
@@ -201,7 +201,7 @@ Public Class UserVerwaltung
             MsgBox(gwC("txtFehlerDelErgebnisse"), MsgBoxStyle.Critical, gwC("txtFehler"))
         End Try
     End Sub
-    Private Sub cdmDelUserHigh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cdmDelUserHigh.Click
+    Private Sub cmdDelUserHigh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelUserHigh.Click
         Dim strUser As String
 
         If lstUser.SelectedItems.Count = 0 Then

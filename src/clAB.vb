@@ -59,14 +59,14 @@ Public Class clAB
     End Function
 
     Public Sub corDpi()
-        Dim lngI As Integer
+        Dim intI As Integer
 
-        For lngI = 0 To Me.Controls.Count - 1
+        For intI = 0 To Me.Controls.Count - 1
             'Funktioniert nicht mit Tabstrip, listbox,
-            Me.Controls(lngI).Width = Me.Controls(lngI).Width / Deklarationen.gblDpiCorX
-            Me.Controls(lngI).Height = Me.Controls(lngI).Height / Deklarationen.gblDpiCorY
-            Me.Controls(lngI).Top = Me.Controls(lngI).Top / Deklarationen.gblDpiCorY
-            Me.Controls(lngI).Left = Me.Controls(lngI).Left / Deklarationen.gblDpiCorX
+            Me.Controls(intI).Width = Me.Controls(intI).Width / Deklarationen.gblDpiCorX
+            Me.Controls(intI).Height = Me.Controls(intI).Height / Deklarationen.gblDpiCorY
+            Me.Controls(intI).Top = Me.Controls(intI).Top / Deklarationen.gblDpiCorY
+            Me.Controls(intI).Left = Me.Controls(intI).Left / Deklarationen.gblDpiCorX
         Next
 
     End Sub

@@ -25,10 +25,10 @@ Partial Class clHand
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(clHand))
         Me.picHand = New System.Windows.Forms.PictureBox()
         Me.picHandFlächeLinks = New System.Windows.Forms.PictureBox()
-        Me.picHandFächeRechts = New System.Windows.Forms.PictureBox()
+        Me.picHandFlächeRechts = New System.Windows.Forms.PictureBox()
         CType(Me.picHand, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picHandFlächeLinks, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.picHandFächeRechts, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picHandFlächeRechts, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'picHand
@@ -53,16 +53,16 @@ Partial Class clHand
         Me.picHandFlächeLinks.TabStop = False
         Me.picHandFlächeLinks.Visible = False
         '
-        'picHandFächeRechts
+        'picHandFlächeRechts
         '
-        Me.picHandFächeRechts.BackColor = System.Drawing.Color.Transparent
-        Me.picHandFächeRechts.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.picHandFächeRechts.Location = New System.Drawing.Point(485, 269)
-        Me.picHandFächeRechts.Name = "picHandFächeRechts"
-        Me.picHandFächeRechts.Size = New System.Drawing.Size(86, 82)
-        Me.picHandFächeRechts.TabIndex = 2
-        Me.picHandFächeRechts.TabStop = False
-        Me.picHandFächeRechts.Visible = False
+        Me.picHandFlächeRechts.BackColor = System.Drawing.Color.Transparent
+        Me.picHandFlächeRechts.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.picHandFlächeRechts.Location = New System.Drawing.Point(485, 269)
+        Me.picHandFlächeRechts.Name = "picHandFlächeRechts"
+        Me.picHandFlächeRechts.Size = New System.Drawing.Size(86, 82)
+        Me.picHandFlächeRechts.TabIndex = 2
+        Me.picHandFlächeRechts.TabStop = False
+        Me.picHandFlächeRechts.Visible = False
         '
         'clHand
         '
@@ -70,19 +70,19 @@ Partial Class clHand
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.Controls.Add(Me.picHandFächeRechts)
+        Me.Controls.Add(Me.picHandFlächeRechts)
         Me.Controls.Add(Me.picHandFlächeLinks)
         Me.Controls.Add(Me.picHand)
         Me.Name = "clHand"
         Me.Size = New System.Drawing.Size(697, 413)
         CType(Me.picHand, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picHandFlächeLinks, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.picHandFächeRechts, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picHandFlächeRechts, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
     Friend WithEvents picHand As System.Windows.Forms.PictureBox
     Friend WithEvents picHandFlächeLinks As System.Windows.Forms.PictureBox
-    Friend WithEvents picHandFächeRechts As System.Windows.Forms.PictureBox
+    Friend WithEvents picHandFlächeRechts As System.Windows.Forms.PictureBox
 
 End Class

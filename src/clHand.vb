@@ -89,12 +89,12 @@ Public Partial Class clHand
             If picHandFlächeLinks.BackgroundImage IsNot Nothing Then picHandFlächeLinks.BackgroundImage.Dispose()
             picHandFlächeLinks.BackgroundImage = objPic
             picHandFlächeLinks.Visible = True
-            picHandFächeRechts.Visible = False
+            picHandFlächeRechts.Visible = False
         Else
-            If picHandFächeRechts.BackgroundImage IsNot Nothing Then picHandFächeRechts.BackgroundImage.Dispose()
-            picHandFächeRechts.BackgroundImage = objPic
+            If picHandFlächeRechts.BackgroundImage IsNot Nothing Then picHandFlächeRechts.BackgroundImage.Dispose()
+            picHandFlächeRechts.BackgroundImage = objPic
             picHandFlächeLinks.Visible = False
-            picHandFächeRechts.Visible = True
+            picHandFlächeRechts.Visible = True
         End If
     End Sub
     Public Sub resizeForm()
@@ -128,10 +128,10 @@ Public Partial Class clHand
         picHand.Width = Me.Width
         picHand.Height = Me.Height
 
-        picHandFächeRechts.Left = picHandFächeRechts.Left * dblX
-        picHandFächeRechts.Top = picHandFächeRechts.Top * dblY
-        picHandFächeRechts.Width = picHandFächeRechts.Width * dblX
-        picHandFächeRechts.Height = picHandFächeRechts.Height * dblY
+        picHandFlächeRechts.Left = picHandFlächeRechts.Left * dblX
+        picHandFlächeRechts.Top = picHandFlächeRechts.Top * dblY
+        picHandFlächeRechts.Width = picHandFlächeRechts.Width * dblX
+        picHandFlächeRechts.Height = picHandFlächeRechts.Height * dblY
 
         picHandFlächeLinks.Left = picHandFlächeLinks.Left * dblX
         picHandFlächeLinks.Top = picHandFlächeLinks.Top * dblY

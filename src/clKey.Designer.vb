@@ -35,7 +35,7 @@ Partial Class clKey
       Me.cmdOK = New System.Windows.Forms.Button
       Me.cmdRight = New System.Windows.Forms.Button
       Me.cmdLeft = New System.Windows.Forms.Button
-      Me.cdmDown = New System.Windows.Forms.Button
+      Me.cmdDown = New System.Windows.Forms.Button
       Me.cmdUp = New System.Windows.Forms.Button
       Me.Label4 = New System.Windows.Forms.Label
       Me.txtBild = New System.Windows.Forms.TextBox
@@ -79,7 +79,7 @@ Partial Class clKey
       Me.grpEdit.Controls.Add(Me.cmdOK)
       Me.grpEdit.Controls.Add(Me.cmdRight)
       Me.grpEdit.Controls.Add(Me.cmdLeft)
-      Me.grpEdit.Controls.Add(Me.cdmDown)
+      Me.grpEdit.Controls.Add(Me.cmdDown)
       Me.grpEdit.Controls.Add(Me.cmdUp)
       Me.grpEdit.Controls.Add(Me.Label4)
       Me.grpEdit.Controls.Add(Me.txtBild)
@@ -213,16 +213,16 @@ Partial Class clKey
       Me.cmdLeft.Text = "3"
       Me.cmdLeft.UseVisualStyleBackColor = True
       '
-      'cdmDown
+      'cmdDown
       '
-      Me.cdmDown.Font = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
-      Me.cdmDown.Location = New System.Drawing.Point(192, 53)
-      Me.cdmDown.Name = "cdmDown"
-      Me.cdmDown.Size = New System.Drawing.Size(22, 22)
-      Me.cdmDown.TabIndex = 9
-      Me.cdmDown.Text = "6"
-      Me.cdmDown.TextAlign = System.Drawing.ContentAlignment.TopCenter
-      Me.cdmDown.UseVisualStyleBackColor = True
+      Me.cmdDown.Font = New System.Drawing.Font("Webdings", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
+      Me.cmdDown.Location = New System.Drawing.Point(192, 53)
+      Me.cmdDown.Name = "cmdDown"
+      Me.cmdDown.Size = New System.Drawing.Size(22, 22)
+      Me.cmdDown.TabIndex = 9
+      Me.cmdDown.Text = "6"
+      Me.cmdDown.TextAlign = System.Drawing.ContentAlignment.TopCenter
+      Me.cmdDown.UseVisualStyleBackColor = True
       '
       'cmdUp
       '
@@ -395,7 +395,7 @@ Partial Class clKey
    Friend WithEvents txtTextEdit As System.Windows.Forms.TextBox
    Friend WithEvents cmdRight As System.Windows.Forms.Button
    Friend WithEvents cmdLeft As System.Windows.Forms.Button
-   Friend WithEvents cdmDown As System.Windows.Forms.Button
+   Friend WithEvents cmdDown As System.Windows.Forms.Button
    Friend WithEvents cmdUp As System.Windows.Forms.Button
    Friend WithEvents cmdOK As System.Windows.Forms.Button
    Friend WithEvents txtText As System.Windows.Forms.Label

@@ -82,7 +82,7 @@ Public Class clKey
    End Sub
 
 
-   Private Sub cdmDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cdmDown.Click
+   Private Sub cmdDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDown.Click
       Me.Top = Me.Top + Val(txtSprung.Text)
    End Sub
 

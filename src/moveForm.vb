@@ -49,17 +49,17 @@ Public Class moveForm
     Private Sub cmdMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMove.Click
         ' Without a chosen group the dialog stays open.
         If lstTexte.SelectedNode Is Nothing Then Exit Sub
-        Dim gblMoveGroup As String = lstTexte.SelectedNode.Text & Deklarationen.gblSla
+        Dim strMoveGroup As String = lstTexte.SelectedNode.Text & Deklarationen.gblSla
         If lstTexte.SelectedNode.Text = ".." Then
             ' ".." stands for the texts folder itself, so the text lands directly in gblTextePfad
             ' with no group part.
-            gblMoveGroup = ""
+            strMoveGroup = ""
         End If
 
         ' gblTextePfad is joined without a separator, so it must already end with one. Example:
         ' group "Briefe" and name "Test" give gblTextePfad & "Briefe" & gblSla & "Test.txt".
-        Deklarationen.gblMovePath = Deklarationen.gblTextePfad & gblMoveGroup & txtTextName.Text & ".txt"
-        Deklarationen.gblMoveGroup = gblMoveGroup
+        Deklarationen.gblMovePath = Deklarationen.gblTextePfad & strMoveGroup & txtTextName.Text & ".txt"
+        Deklarationen.gblMoveGroup = strMoveGroup
         Deklarationen.gblmoveText = txtTextName.Text
 
         Me.Close()

@@ -68,7 +68,7 @@ Public Class UserVerwaltungTests
         Verwalte(Sub(dlg)
                      Waehle(dlg, "Anna")
                      AntworteMeldung("Yes")
-                     dlg.cdmDelUserHigh.PerformClick()
+                     dlg.cmdDelUserHigh.PerformClick()
                      Assert.False(File.Exists(gblHighscorePfad & "Anna.st"))
                      Assert.True(File.Exists(gblHighscorePfad & "Bert.st"))
 
