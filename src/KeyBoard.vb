@@ -704,9 +704,9 @@ Public Class KeyBoard
         ' Ticks are 100 ns each: /10,000,000 gives seconds and /60 gives minutes. Example: a
         ' 200-character text with 100 left gives 200 - 100 - 1 = 99. With a penalty of 2 and 3
         ' errors that is 93, and after 30 s this shows 93 / 0.5 = 186 strokes per minute.
-        objAnschläge.txtText.Text = Int(intTemp / ((Now.TimeOfDay.Ticks - CDbl(timStart)) / 10000000 / 60))
+        objAnschläge.txtText.Text = Int(intTemp / ((Now.TimeOfDay.Ticks - CDbl(timStart)) / TimeSpan.TicksPerSecond / 60))
 
-        dblZeit = Format((Now.TimeOfDay.Ticks - CDbl(timStart)) / 10000000, "###.0")
+        dblZeit = Format((Now.TimeOfDay.Ticks - CDbl(timStart)) / TimeSpan.TicksPerSecond, "###.0")
 
         ' dblZeit is rounded to one decimal by Format, then held at 0.5 s or more.
         If dblZeit < 0.5 Then dblZeit = 0.5
@@ -731,7 +731,7 @@ Public Class KeyBoard
         ' Points per key are Int(gblTPB + intAlP + gblTPZ * gblMinTime / seconds since the last
         ' key), times intSZ. With 1, 1, 1 and 0.5 at 0.25 s this is Int(1 + 1 + 2) = 4. A wrong
         ' key gives -8 because intSZ is -2. The total is then held at 0 or above.
-        objScore.txtText.Text = CDbl(objScore.txtText.Text) + Int(gblTPB + intAlP + (gblTPZ * (gblMinTime / (dblTicks / 10000000)))) * intSZ
+        objScore.txtText.Text = CDbl(objScore.txtText.Text) + Int(gblTPB + intAlP + (gblTPZ * (gblMinTime / (dblTicks / TimeSpan.TicksPerSecond)))) * intSZ
         If CDbl(objScore.txtText.Text) < 0 Then objScore.txtText.Text = "0"
 
         timScore = Now.TimeOfDay.Ticks
@@ -823,9 +823,9 @@ Public Class KeyBoard
             End If
             'Die Scorepunkte hochzählen
 
-            objScore.txtText.Text = CDbl(objScore.txtText.Text) + Int(gblTPB + intSZ + (gblTPZ * (gblMinTime / ((Now.TimeOfDay.Ticks - CDbl(timScore) + 0.01) / 10000000)))) * intAlP
+            objScore.txtText.Text = CDbl(objScore.txtText.Text) + Int(gblTPB + intSZ + (gblTPZ * (gblMinTime / ((Now.TimeOfDay.Ticks - CDbl(timScore) + 0.01) / TimeSpan.TicksPerSecond)))) * intAlP
 
-            dblZeit = Format((Now.TimeOfDay.Ticks - CDbl(timStart)) / 10000000, "###.0")
+            dblZeit = Format((Now.TimeOfDay.Ticks - CDbl(timStart)) / TimeSpan.TicksPerSecond, "###.0")
 
             If CDbl(objScore.txtText.Text) < 0 Then objScore.txtText.Text = "0"
 
