@@ -146,14 +146,14 @@ Public Class Anmeldung
             lstUser.Items.Clear()
 
             Do Until objReader.EndOfStream
-                Dim txtB As String
+                Dim strZeile As String
                 Dim tmpSplit() As String
                 'Read the UserFile untill you reach the end
                 'Split the data into user and image file
-                txtB = objReader.ReadLine()
+                strZeile = objReader.ReadLine()
 
-                If Not txtB.Trim = "" Then
-                    tmpSplit = Split(txtB, vbTab)
+                If Not strZeile.Trim = "" Then
+                    tmpSplit = Split(strZeile, vbTab)
 
                     If UBound(tmpSplit) = 1 Then
                         'Add the User to the Listview
@@ -195,8 +195,8 @@ Public Class Anmeldung
             Dim objWriter As New StreamWriter(gblUserFilePfad, False, Encoding.Default)
             For i = 0 To lstUser.Items.Count - 1
                 '(UserName. MyImagefile)
-                Dim txtSave As String = lstUser.Items(i).Text & vbTab & lstUser.Items(i).ImageKey
-                objWriter.WriteLine(txtSave)
+                Dim strZeile As String = lstUser.Items(i).Text & vbTab & lstUser.Items(i).ImageKey
+                objWriter.WriteLine(strZeile)
             Next
             objWriter.Close()
 

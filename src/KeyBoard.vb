@@ -696,15 +696,15 @@ Public Class KeyBoard
         End If
 
         'Anschlagsmesser aufbauen
-        Dim intTemp As Integer = CInt((gblÜbungstext.Length - objTextLine.txtRight.Text.Length - 1 - gblFehlerPunkte * CDbl(objFehler.txtText.Text)))
+        Dim intNettoAnschläge As Integer = CInt((gblÜbungstext.Length - objTextLine.txtRight.Text.Length - 1 - gblFehlerPunkte * CDbl(objFehler.txtText.Text)))
 
         'Sicherstellen das TimeScore die 0 nicht unterschreitet
-        If intTemp < 0 Then intTemp = 0
+        If intNettoAnschläge < 0 Then intNettoAnschläge = 0
 
         ' Ticks are 100 ns each: /10,000,000 gives seconds and /60 gives minutes. Example: a
         ' 200-character text with 100 left gives 200 - 100 - 1 = 99. With a penalty of 2 and 3
         ' errors that is 93, and after 30 s this shows 93 / 0.5 = 186 strokes per minute.
-        objAnschläge.txtText.Text = Int(intTemp / ((Now.TimeOfDay.Ticks - CDbl(timStart)) / TimeSpan.TicksPerSecond / 60))
+        objAnschläge.txtText.Text = Int(intNettoAnschläge / ((Now.TimeOfDay.Ticks - CDbl(timStart)) / TimeSpan.TicksPerSecond / 60))
 
         dblZeit = Format((Now.TimeOfDay.Ticks - CDbl(timStart)) / TimeSpan.TicksPerSecond, "###.0")
 

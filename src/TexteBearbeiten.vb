@@ -321,9 +321,9 @@ Public Class TexteBearbeiten
     Sub LadeText(ByVal strPath As String)
         If System.IO.File.Exists(strPath) Then
             Try                                                 'LadeText
-                Dim sw As New System.IO.StreamReader(strPath, System.Text.Encoding.Default)
-                txtÜbungstext.Text = sw.ReadToEnd()
-                sw.Close()
+                Dim sr As New System.IO.StreamReader(strPath, System.Text.Encoding.Default)
+                txtÜbungstext.Text = sr.ReadToEnd()
+                sr.Close()
                 txtÜbungstext.Focus()
                 strTextCache = txtÜbungstext.Text
             Catch ex As Exception

@@ -50,10 +50,10 @@ Public Class clKey
       txtTextEdit.Text = txtText.Text
       txtHöhe.Text = Me.Height
       txtBreite.Text = Me.Width
-      Dim hilf As String = "0" & txtNummer.Text
+      Dim strNummer As String = "0" & txtNummer.Text
       ' Keeps the last two digits, so number 7 gives "key07" and 12 gives "key12".
-      hilf = hilf.Substring(hilf.Length - 2, 2)
-      txtBild.Text = "key" & hilf
+      strNummer = strNummer.Substring(strNummer.Length - 2, 2)
+      txtBild.Text = "key" & strNummer
       ' This matches the designer size, so the edit panel fits.
       Me.Width = 392
       Me.Height = 191
